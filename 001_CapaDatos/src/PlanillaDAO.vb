@@ -1,0 +1,5 @@
+Imports System.Data.OleDb
+
+Partial Public Class Planilla
+
+End Class

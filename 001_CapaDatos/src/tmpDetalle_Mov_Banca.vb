@@ -1,0 +1,5 @@
+Imports System.Data.OleDb
+
+Partial Public Class tmpDetalle_Mov_Banca
+
+End Class
