@@ -56,6 +56,8 @@ Public Class DAO_JUEGO
         Using bcd As SalaDataContext = CBaseDato.getConexionDirecta
             Try
                 Validar(o_Jue)
+                Dim o_Del As Juego = (From A In bcd.Juego Where A.Codigo = o_Jue.Codigo Select A).SingleOrDefault
+                bcd.Juego.DeleteOnSubmit(o_Del)
                 bcd.SubmitChanges()
                 bcd.Dispose()
             Catch ex As Exception

@@ -789,7 +789,7 @@ Public Class DAO_MESAJUEGO
         Dim resultado As String = ""
         Using dtx As SalaDataContext = CBaseDato.getConexionDirecta
             Dim id_mesa As Nullable(Of Integer) = dtx.Obtener_ID_Mesa(pJuego, p_nro_mesa)
-
+            resultado = id_mesa.ToString
         End Using
         Return resultado
     End Function

@@ -1,0 +1,9 @@
+#!/usr/bin/env bash
+# Starts the program: local PostgreSQL with its databases (made from the shipped SQL when missing), then slnAppSala under Mono.
+# Needs a display; without one it runs on Xvfb (xvfb-run).
+set -euo pipefail
+root=$(cd "$(dirname "$0")/.." && pwd)
+bash "$root/scripts/db.sh"
+[ -f "$root/002_slnAppSala/src/bin/Debug/net48/slnAppSala.exe" ] || dotnet build "$root/slnAppSala.slnx" -nologo -v q
+cd "$root/002_slnAppSala/src/bin/Debug/net48"
+if [ -n "${DISPLAY:-}" ]; then exec env MONO_IOMAP=all mono slnAppSala.exe; else exec xvfb-run -a env MONO_IOMAP=all mono slnAppSala.exe; fi
