@@ -220,7 +220,7 @@ Public Class pkg_octa_reception
                     ' reference it evaluated at its start.
                     With cmd2
                         .Connection = bd
-                        .CommandText = "APIFLOOR.PKG_OCTA_CASHLESS.commit rollback_transaction"
+                        .CommandText = "APIFLOOR.PKG_OCTA_CASHLESS.rollback_transaction"
                         .CommandType = CommandType.StoredProcedure
                         .Parameters.Add("p_terminal_id", 1)
                         .Parameters.Add("p_terminal_type", 1)
