@@ -6,4 +6,4 @@ root=$(cd "$(dirname "$0")/.." && pwd)
 bash "$root/scripts/db.sh"
 [ -f "$root/002_slnAppSala/src/bin/Debug/net48/slnAppSala.exe" ] || dotnet build "$root/slnAppSala.slnx" -nologo -v q
 cd "$root/002_slnAppSala/src/bin/Debug/net48"
-if [ -n "${DISPLAY:-}" ]; then exec env MONO_IOMAP=all mono slnAppSala.exe; else exec xvfb-run -a env MONO_IOMAP=all mono slnAppSala.exe; fi
+if [ -n "${DISPLAY:-}" ]; then exec env MONO_IOMAP=all mono slnAppSala.exe; else exec xvfb-run -a -s '-screen 0 1280x1024x24' env MONO_IOMAP=all mono slnAppSala.exe; fi

@@ -6,7 +6,7 @@ cd "$root"
 bash scripts/db.sh --fresh
 dotnet build slnAppSala.slnx -nologo -v q
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)/xunit.console.exe
-run() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a "$@"; fi; }
+run() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
 cd tests/SalaTests/bin/Debug/net48
 set +e
 run env MONO_IOMAP=all mono "$runner" SalaTests.dll -noappdomain -parallel none -xml "$root/TestResults.xml"

@@ -126,7 +126,7 @@ Public Class frmCargaPunto
                     oJonavia.transaction_id = puntos
                     z.ActualizarRegistoOctavia(oJonavia)
                     Dim xx As New CapaDatos.pkg_octa_loyalty
-                    Dim pt As Integer = xx.get_card_balance(txtTarjeta.Text)
+                    Dim pt As Integer = xx.get_card_balance(sTarjetaBanda)
                     lblPuntos.Text = Format(pt, "##,##0")
                     ' Cleared after an award so another award needs a new swipe and lookup.
                     sTarjetaBanda = ""

@@ -37,6 +37,8 @@ Partial Class frmMenu
         Me.label3 = New System.Windows.Forms.Label()
         Me.pictureBox1 = New System.Windows.Forms.PictureBox()
         Me.pnlMenu = New System.Windows.Forms.Panel()
+        Me.btnCargaPunto = New System.Windows.Forms.Button()
+        Me.btnInvitacion = New System.Windows.Forms.Button()
         Me.btnSolicitarInvitacion = New System.Windows.Forms.Button()
         Me.btnCanje = New System.Windows.Forms.Button()
         Me.btnSalir = New System.Windows.Forms.Button()
@@ -210,6 +212,8 @@ Partial Class frmMenu
         'pnlMenu
         '
         Me.pnlMenu.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.pnlMenu.Controls.Add(Me.btnCargaPunto)
+        Me.pnlMenu.Controls.Add(Me.btnInvitacion)
         Me.pnlMenu.Controls.Add(Me.btnSolicitarInvitacion)
         Me.pnlMenu.Controls.Add(Me.btnCanje)
         Me.pnlMenu.Controls.Add(Me.btnSalir)
@@ -222,6 +226,26 @@ Partial Class frmMenu
         Me.pnlMenu.Name = "pnlMenu"
         Me.pnlMenu.Size = New System.Drawing.Size(1195, 533)
         Me.pnlMenu.TabIndex = 15
+        '
+        'btnCargaPunto
+        '
+        Me.btnCargaPunto.Font = New System.Drawing.Font("Arial Narrow", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnCargaPunto.Location = New System.Drawing.Point(11, 404)
+        Me.btnCargaPunto.Name = "btnCargaPunto"
+        Me.btnCargaPunto.Size = New System.Drawing.Size(580, 83)
+        Me.btnCargaPunto.TabIndex = 20
+        Me.btnCargaPunto.Text = "CARGA DE PUNTOS POR TARJETA"
+        Me.btnCargaPunto.UseVisualStyleBackColor = True
+        '
+        'btnInvitacion
+        '
+        Me.btnInvitacion.Font = New System.Drawing.Font("Arial Narrow", 30.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnInvitacion.Location = New System.Drawing.Point(601, 404)
+        Me.btnInvitacion.Name = "btnInvitacion"
+        Me.btnInvitacion.Size = New System.Drawing.Size(580, 83)
+        Me.btnInvitacion.TabIndex = 21
+        Me.btnInvitacion.Text = "SOLICITAR INVITACION"
+        Me.btnInvitacion.UseVisualStyleBackColor = True
         '
         'btnSolicitarInvitacion
         '
@@ -343,6 +367,8 @@ Partial Class frmMenu
     Private WithEvents btnCambioPagador As Button
     Private WithEvents lblFechaHora As Label
     Private WithEvents btnSolicitarInvitacion As Button
+    Private WithEvents btnCargaPunto As Button
+    Private WithEvents btnInvitacion As Button
     Private WithEvents btnCanje As Button
     Private WithEvents lblTurno As Label
     Private WithEvents Label7 As Label

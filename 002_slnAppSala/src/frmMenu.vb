@@ -32,6 +32,8 @@ Public Class frmMenu
         btnCanje.Enabled = btn
         btnCierre.Enabled = btn
         btnSolicitarInvitacion.Enabled = btn
+        btnCargaPunto.Enabled = btn
+        btnInvitacion.Enabled = btn
     End Sub
 
     Private Sub frmMenu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -47,7 +49,7 @@ Public Class frmMenu
         Me.Close()
     End Sub
 
-    Private Sub btnMenu_Click(sender As Object, e As EventArgs) Handles btnCambioPagador.Click, btnCambioSupervisor.Click, btnOperacionBanca.Click, btnRetiroStaker.Click, btnSalir.Click, btnCierre.Click, btnCanje.Click, btnSolicitarInvitacion.Click
+    Private Sub btnMenu_Click(sender As Object, e As EventArgs) Handles btnCambioPagador.Click, btnCambioSupervisor.Click, btnOperacionBanca.Click, btnRetiroStaker.Click, btnSalir.Click, btnCierre.Click, btnCanje.Click, btnSolicitarInvitacion.Click, btnCargaPunto.Click, btnInvitacion.Click
         Dim btn As Button = CType(sender, Button)
         Dim frmHijo As New Form
         Try
@@ -88,6 +90,12 @@ Public Class frmMenu
                     frmHijo = New frmCanje()
                 Case "btnSolicitarInvitacion"
                     frmHijo = New frmJugadores()
+                    frmHijo.ShowDialog()
+                Case "btnCargaPunto"
+                    frmHijo = New frmCargaPunto()
+                    frmHijo.ShowDialog()
+                Case "btnInvitacion"
+                    frmHijo = New frmInvitacionLista()
                     frmHijo.ShowDialog()
             End Select
 
