@@ -9,7 +9,7 @@ runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)/xunit.
 run() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
 cd tests/SalaTests/bin/Debug/net48
 set +e
-run env MONO_IOMAP=all mono "$runner" SalaTests.dll -noappdomain -parallel none -xml "$root/TestResults.xml"
+run env MONO_IOMAP=all mono "$runner" SalaTests.dll -parallel none -xml "$root/TestResults.xml"
 rc=$?
 set -e
 python3 - "$root/TestResults.xml" <<'PY' || true

@@ -108,6 +108,7 @@ Public Class DAO_ARION
     Public Sub Borrar(p_Obj As Temp_Item_Comanda)
         Using bcd As SalaDataContext = CBaseDato.getConexionDirecta
             Try
+                bcd.Temp_Item_Comanda.Attach(p_Obj)
                 bcd.Temp_Item_Comanda.DeleteOnSubmit(p_Obj)
                 bcd.SubmitChanges()
                 bcd.Dispose()
