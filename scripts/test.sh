@@ -9,10 +9,10 @@ runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)/xunit.
 run() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
 cd tests/SalaTests/bin/Debug/net48
 set +e
-run env MONO_IOMAP=all mono "$runner" SalaTests.dll -parallel none -xml "$root/TestResults.xml"
+run env LANG=es_PY.UTF-8 MONO_IOMAP=all mono "$runner" SalaTests.dll -parallel none -xml "$root/tests/SalaTests/bin/TestResults.xml"
 rc=$?
 set -e
-python3 - "$root/TestResults.xml" <<'PY' || true
+python3 - "$root/tests/SalaTests/bin/TestResults.xml" <<'PY' || true
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find('assembly')
 print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {a.get('skipped')} skipped")

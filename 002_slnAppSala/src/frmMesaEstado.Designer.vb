@@ -287,6 +287,7 @@ Partial Class frmMesaEstado
         Me.grdFicha.Location = New System.Drawing.Point(9, 153)
         Me.grdFicha.Name = "grdFicha"
         Me.grdFicha.ReadOnly = True
+        Me.grdFicha.RowTemplate.Height = 40
         Me.grdFicha.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdFicha.Size = New System.Drawing.Size(937, 437)
         Me.grdFicha.TabIndex = 46

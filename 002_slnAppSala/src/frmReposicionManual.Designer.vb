@@ -96,6 +96,7 @@ Partial Class frmReposicionManual
         Me.grdFicha.Location = New System.Drawing.Point(16, 194)
         Me.grdFicha.Name = "grdFicha"
         Me.grdFicha.ReadOnly = True
+        Me.grdFicha.RowTemplate.Height = 40
         Me.grdFicha.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdFicha.Size = New System.Drawing.Size(918, 418)
         Me.grdFicha.TabIndex = 46
