@@ -255,9 +255,6 @@ RETURNS TABLE ("Codigo" integer, "Valor" numeric(18,0), "Cantidad" numeric(10,0)
 LANGUAGE plpgsql AS $$
 #variable_conflict use_variable
 BEGIN
-    IF NOT EXISTS (SELECT 1 FROM dbo."Planilla" p WHERE p."Id" = "ID") THEN
-        RAISE EXCEPTION 'La mesa no tiene una planilla abierta.';
-    END IF;
     RETURN QUERY
     SELECT f."Codigo", f."Valor", d."Columna2", f."Valor" * d."Columna2"
     FROM dbo."DetallePlanilla" d JOIN dbo."Ficha" f ON f."Codigo" = d."ficha"

@@ -601,6 +601,7 @@ Public Class DAO_MESAJUEGO
 
                     id_planilla = dtx.Cierre_Banca_2022(p_id_juego, p_nro_mesa, p_partida)
 
+                    objReturn = (From A In dtx.Planilla Where A.Id = id_planilla).Single
                     dtx.tmpDetalle_Mov_Banca.DeleteAllOnSubmit(p_detalle_ficha)
                     dtx.SubmitChanges()
 
