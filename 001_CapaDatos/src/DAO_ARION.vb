@@ -123,6 +123,13 @@ Public Class DAO_ARION
         Dim flag = False
         Using bcd As SalaDataContext = CBaseDato.getConexionDirecta
             Try
+                For Each oTemp In (From A In bcd.Temp_Item_Comanda
+                                   Where A.id_planilla = p_id_planilla And A.enviado = "N"
+                                   Select A).ToList
+                    bcd.Item_Comanda.InsertOnSubmit(New Item_Comanda With {.id_planilla = oTemp.id_planilla, .id_item_comanda = oTemp.id_item_comanda,
+                        .id_producto = oTemp.id_producto, .descripcion = oTemp.descripcion, .cantidad = oTemp.cantidad, .Fecha_Envio = Now})
+                    oTemp.enviado = "S"
+                Next
                 bcd.SubmitChanges()
                 bcd.Dispose()
                 ' Reached only after SubmitChanges succeeds. A failure is rethrown, so callers see
