@@ -24,6 +24,7 @@ Public Class frmCambioPagador
 
             dMontoTotal = dMontoTotal + (ficha.CANTIDAD * ficha.DENOMINACION)
         Next
+        lblTotal.Text = Format(dMontoTotal, "##,##0")
     End Sub
     Private Sub grdFicha_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdFicha.CellDoubleClick
         Dim oFrm As frmTeclado

@@ -11,6 +11,7 @@ Public Class frmCierre
             grdFicha.Rows.Add(Fila.COD.ToString, Format(Fila.DENOMINACION, "##,##0"), Format(Fila.CANTIDAD, "##,##0"), Format(Fila.CANTIDAD * Fila.DENOMINACION, "##,##0"))
             dMontoTotal += (Fila.CANTIDAD * Fila.DENOMINACION)
         Next
+        lblTotal.Text = Format(dMontoTotal, "##,##0")
 
     End Sub
 

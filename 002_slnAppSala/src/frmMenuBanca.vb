@@ -103,7 +103,7 @@ Public Class frmMenuBanca
                 Case "btnRetirarFicha"
 
                     Dim frmMsg As New frmMensajes
-                    frmMsg.sMensaje = "CONFIRMAR QUE DESEAR CARGAR UNA REPOSICION MANUAL ???"
+                    frmMsg.sMensaje = "CONFIRMAR QUE DESEAR CARGAR UN RETIRO DE FICHA MANUAL ???"
                     frmMsg.ShowDialog()
 
                     If frmMsg.bConfirmar = True Then
