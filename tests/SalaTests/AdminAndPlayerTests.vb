@@ -240,26 +240,53 @@ Public Class AdminAndPlayerTests
     End Sub
 
     <Fact>
-    Public Sub Order_Lines_Added_As_frmAgregarProducto_Does_Show_On_The_Open_Sheet()
+    Public Sub ACEPTAR_On_frmAgregarProducto_Adds_The_Line_To_The_Open_Sheet()
         Dim arion As New DAO_ARION
-        Dim planilla = dao.GetPlanilla(1, NuevaMesa(abrir:=True).Nro.Value)
+        Dim mesa = NuevaMesa(abrir:=True)
+        pJuego = New DAO_JUEGO().GetJuego(1)
+        pMesa = mesa
+        pPlanilla = dao.GetPlanilla(1, mesa.Nro.Value)
         For Each producto In {5, 1}
-            Dim oItem As New Temp_Item_Comanda
-            oItem.id_planilla = planilla.Id
-            oItem.id_producto = producto
-            oItem.descripcion = arion.GetProducto(producto).descripcion
-            oItem.cantidad = 2
-            oItem.enviado = "N"
-            arion.Nuevo_(oItem)
+            ' As frmInvitacionLista opens it for a product.
+            Dim frm As New frmAgregarProducto With {.Text_Producto = arion.GetProducto(producto).descripcion, .Codigo_Producto = producto, .Cantidad = 2, .Valor = ""}
+            frm.Show()
+            KeypadTests.Pulsar(frm, "btnAceptar")
+            Assert.Equal("2", frm.Valor)
         Next
-        Dim lineas = arion.GetTempItemComanda(CInt(planilla.Id)).OrderBy(Function(l) l.id_item_comanda).ToList()
+        Dim lineas = arion.GetTempItemComanda(CInt(pPlanilla.Id)).OrderBy(Function(l) l.id_item_comanda).ToList()
         Assert.Equal({1D, 2D}, lineas.Select(Function(l) l.id_item_comanda))
         Assert.Equal({"SANDWICH DE MIGA", "GASEOSA 500 ML"}, lineas.Select(Function(l) l.descripcion))
         Assert.Equal(2, lineas(0).cantidad)
+        Assert.All(lineas, Sub(l) Assert.Equal("N", l.enviado))
 
         lineas(0).cantidad = 4
         arion.Modificar(lineas(0))
-        Assert.Equal(4, arion.GetTempItemComanda(CInt(planilla.Id)).Single(Function(l) l.id_item_comanda = 1).cantidad)
+        Assert.Equal(4, arion.GetTempItemComanda(CInt(pPlanilla.Id)).Single(Function(l) l.id_item_comanda = 1).cantidad)
+    End Sub
+
+    <Fact>
+    Public Sub Sending_The_Order_Copies_Each_Pending_Line_Once()
+        Dim arion As New DAO_ARION
+        Dim planilla = dao.GetPlanilla(1, NuevaMesa(abrir:=True).Nro.Value)
+        Dim agregar = Sub(producto As Integer) arion.Nuevo_(New Temp_Item_Comanda With {.id_planilla = planilla.Id, .id_producto = producto,
+                .descripcion = arion.GetProducto(producto).descripcion, .cantidad = producto + 1, .enviado = "N"})
+        agregar(5)
+        agregar(1)
+        agregar(3)
+        Assert.True(arion.Insertar_Comanda(CInt(planilla.Id)))
+        agregar(6)
+        Assert.True(arion.Insertar_Comanda(CInt(planilla.Id)))
+
+        Dim pendientes = arion.GetTempItemComanda(CInt(planilla.Id)).OrderBy(Function(l) l.id_item_comanda).ToList()
+        Using dtx = CBaseDato.getConexionDirecta()
+            Dim enviadas = dtx.Item_Comanda.Where(Function(i) i.id_planilla = planilla.Id).OrderBy(Function(i) i.id_item_comanda).ToList()
+            Assert.Equal(pendientes.Select(Function(l) l.id_item_comanda), enviadas.Select(Function(i) i.id_item_comanda))
+            Assert.Equal({5, 1, 3, 6}, enviadas.Select(Function(i) i.id_producto))
+            Assert.Equal(pendientes.Select(Function(l) l.descripcion), enviadas.Select(Function(i) i.descripcion))
+            Assert.Equal({6, 2, 4, 7}, enviadas.Select(Function(i) i.cantidad.Value))
+            Assert.All(enviadas, Sub(i) Assert.NotNull(i.Fecha_Envio))
+        End Using
+        Assert.All(pendientes, Sub(l) Assert.Equal("S", l.enviado))
     End Sub
 
     <Fact>
@@ -311,17 +338,9 @@ Public Class AdminAndPlayerTests
         Sentar(mesa.ID, "2")
         Dim jugCarga = dao.lstJugadores(mesa.ID).Single(Function(j) j.INDICE = 2)
 
-        Dim octaTran As New Octavia_Transaccion
-        octaTran.id_Juego = 1
-        octaTran.mesa = mesa.Nro
-        octaTran.id_Planilla = Convert.ToInt32(planilla.Id)
-        octaTran.terminal_id = mesa.ID
-        octaTran.terminal_type = 1
-        octaTran.card_numero = jugCarga.TARJETA_NUEMRO
-        octaTran.nomb_apellido = jugCarga.NOMBRE
-        octaTran.doc_nro = jugCarga.CEDULA
-        octaTran.amount = Integer.Parse("1500")
-        octaTran.comment = "SALA : RULETA MESA NRO. " & mesa.Nro.ToString & "; Puntos 1500"
+        ' frmJugadores' path waits on its keypad and confirmations (modal), so its calls are made here.
+        Dim octaTran As New Octavia_Transaccion With {.id_Juego = 1, .mesa = mesa.Nro, .id_Planilla = CInt(planilla.Id),
+            .terminal_id = mesa.ID, .terminal_type = 1, .card_numero = jugCarga.TARJETA_NUEMRO, .amount = 1500, .comment = "PUNTOS"}
         dao.AddRegistoOctavia(octaTran)
         Assert.True(octaTran.id_Registro > 0)
 
@@ -365,6 +384,7 @@ Public Class AdminAndPlayerTests
                                      "DELETE FROM dbo.""Detalle_Mov_Banca"" WHERE ""ID"" IN " & pedidos,
                                      "DELETE FROM dbo.""Movimiento_Banca"" WHERE ""ID"" IN " & pedidos,
                                      "DELETE FROM dbo.""Temp_Item_Comanda"" WHERE ""id_planilla"" IN " & planillas,
+                                     "DELETE FROM dbo.""Item_Comanda"" WHERE ""id_planilla"" IN " & planillas,
                                      "DELETE FROM dbo.""Octavia_Transaccion"" WHERE ""id_Planilla"" IN " & planillas,
                                      "DELETE FROM dbo.""DetallePlanilla"" WHERE ""Id"" IN " & planillas,
                                      "DELETE FROM dbo.""Planilla"" WHERE ""Id"" IN " & planillas,

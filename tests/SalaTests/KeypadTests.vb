@@ -1,5 +1,3 @@
-Imports slnAppSala
-
 Public Class KeypadTests
     Private Function Teclado(valor As String, maximo As Integer) As frmTeclado
         Dim frm As New frmTeclado With {.Valor = valor, .MaxText = maximo}
@@ -7,7 +5,7 @@ Public Class KeypadTests
         Return frm
     End Function
 
-    Private Sub Pulsar(frm As frmTeclado, boton As String)
+    Friend Shared Sub Pulsar(frm As Form, boton As String)
         CType(frm.Controls.Find(boton, True)(0), Button).PerformClick()
     End Sub
 

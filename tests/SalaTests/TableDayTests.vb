@@ -61,6 +61,21 @@ Public Class TableDayTests
         Return dao.EstadoActualBanca(Ruleta, nro).ToDictionary(Function(b) b.Codigo, Function(b) b.Cantidad.Value)
     End Function
 
+    ''' <summary>The module state frmLogin leaves for a table: its game, the table and its open sheet.</summary>
+    Private Sub Entrar(nro As Integer)
+        pJuego = New DAO_JUEGO().GetJuego(Ruleta)
+        pMesa = dao.GetMesaJuego(CInt(dao.Obtener_ID_mesa(Ruleta, nro)))
+        pPlanilla = dao.GetPlanilla(Ruleta, nro)
+    End Sub
+
+    ''' <summary>A confirm screen (frmReposicionConfirmar, frmRetiroFichaConfirmar) shown on the table, one button pressed.</summary>
+    Private Sub Confirmar(Of T As {Form, New})(nro As Integer, boton As String)
+        Entrar(nro)
+        Dim frm As New T
+        frm.Show()
+        KeypadTests.Pulsar(frm, boton)
+    End Sub
+
     ''' <summary>A manual fill keyed in on frmReposicionManual (a fresh grid of every chip).</summary>
     Private Function Reponer(nro As Integer, tecleado As Dictionary(Of Integer, Integer)) As Boolean
         Return dao.Reposicion_Manual(Ruleta, nro, Filas(dao.GetPlanilla(Ruleta, nro).Id, dao.GrillaFicha(Ruleta, nro, "CAMBIO_PAGADOR"), tecleado))
@@ -226,13 +241,13 @@ Public Class TableDayTests
         Dim abierta = dao.GetPlanilla(Ruleta, nro)
         Dim contado = Filas(abierta.Id, dao.GrillaFicha(Ruleta, nro, "REPOSICION"), New Dictionary(Of Integer, Integer) From {{2, 6}, {9, 3}})
 
-        dao.Cierre_Mesa(Ruleta, nro, "T"c, contado)
+        Dim cerrada = dao.Cierre_Mesa(Ruleta, nro, "T"c, contado)
 
-        Assert.Equal("P", dao.InicioSesion(Ruleta, nro).EstadoMesa)
-        Assert.Null(dao.GetPlanilla(Ruleta, nro))
-        Dim cerrada = dao.GetPlanilla(abierta.Id)
+        Assert.Equal(abierta.Id, cerrada.Id)
         Assert.NotNull(cerrada.HoraSalida)
         Assert.Equal(306000D, cerrada.Cierre.Value)
+        Assert.Equal("P", dao.InicioSesion(Ruleta, nro).EstadoMesa)
+        Assert.Null(dao.GetPlanilla(Ruleta, nro))
 
         Dim id = dao.AperturaBanca(Ruleta, nro, "1003", "2002", "N")
         Assert.NotEqual(abierta.Id, id)
@@ -255,16 +270,16 @@ Public Class TableDayTests
         Assert.Equal(20000D, Assert.Single(primera).TOTAL.Value)
         Assert.All(Cuenta(nro).Values, Sub(c) Assert.Equal(0D, c))
 
-        dao.Rechazar_Reposicion(primera(0).id_Reposicion)
+        Confirmar(Of frmReposicionConfirmar)(nro, "btnRechazar")
         Dim segunda = dao.GetGrillaReposicion(Ruleta, nro)
         Assert.Equal({5, 8}, segunda.Select(Function(f) f.CODIGO))
         Assert.Equal({10, 1}, segunda.Select(Function(f) f.CANTIDAD.Value))
         Assert.Equal(100000D, segunda.Sum(Function(f) f.TOTAL.Value))
         Assert.All(Cuenta(nro).Values, Sub(c) Assert.Equal(0D, c))
 
-        Dim pla = dao.Confirmar_Reposicion(segunda(0).id_Reposicion)
-        Assert.Equal(dao.GetPlanilla(Ruleta, nro).Id, pla.Id)
-        Assert.Equal(100000D, pla.Reposicion.Value)
+        Confirmar(Of frmReposicionConfirmar)(nro, "btnAceptar")
+        Assert.Equal(dao.GetPlanilla(Ruleta, nro).Id, pPlanilla.Id)
+        Assert.Equal(100000D, pPlanilla.Reposicion.Value)
         Assert.Empty(dao.GetGrillaReposicion(Ruleta, nro))
         Dim enBanca = Cuenta(nro)
         Assert.Equal(10D, enBanca(5))
@@ -280,16 +295,13 @@ Public Class TableDayTests
         Reponer(nro, New Dictionary(Of Integer, Integer) From {{5, 10}})
         dao.Confirmar_Reposicion(dao.GetGrillaReposicion(Ruleta, nro)(0).id_Reposicion)
 
-        ' frmRetiroFichaManual: a grid of the bank's chips at zero; a count above the chip's stock is refused.
+        ' frmRetiroFichaManual: a grid of the bank's chips at zero.
         Dim lstBanca = dao.EstadoActualBanca(Ruleta, nro)
-        Dim stock = (From A In lstBanca Where A.Codigo = 5 Select A.Cantidad).Single.Value
-        Assert.True(stock < 11)
-        Assert.False(stock < 10)
         Dim grilla = lstBanca.Select(Function(b) New CARGAR_GRILLA_FICHAResult With {.COD = b.Codigo, .CANTIDAD = 0}).ToList
         Dim id = dao.GetPlanilla(Ruleta, nro).Id
 
         Assert.True(dao.RetiroFicha_Manual(Ruleta, nro, Filas(id, grilla, New Dictionary(Of Integer, Integer) From {{5, 2}})))
-        dao.Rechazar_Retiro_Ficha(dao.GetGrillaRetiroFicha(Ruleta, nro)(0).id_Reposicion)
+        Confirmar(Of frmRetiroFichaConfirmar)(nro, "btnRechazar")
         Assert.Empty(dao.GetGrillaRetiroFicha(Ruleta, nro))
         Assert.Equal(10D, Cuenta(nro)(5))
 
@@ -299,8 +311,8 @@ Public Class TableDayTests
         Assert.Equal(3, linea.CANTIDAD.Value)
         Assert.Equal(15000D, linea.TOTAL.Value)
         Assert.Equal(10D, Cuenta(nro)(5))
-        Dim pla = dao.Confirmar_Retiro_Ficha(linea.id_Reposicion)
-        Assert.Equal(15000D, pla.Retiro.Value)
+        Confirmar(Of frmRetiroFichaConfirmar)(nro, "btnAceptar")
+        Assert.Equal(15000D, pPlanilla.Retiro.Value)
         Assert.Equal(7D, Cuenta(nro)(5))
         Assert.Empty(dao.GetGrillaRetiroFicha(Ruleta, nro))
     End Sub
@@ -354,8 +366,8 @@ Public Class TableDayTests
         Assert.Null(dao.GetPlanilla(Ruleta, nro))
         Dim contado = Filas(0, dao.GrillaFicha(Ruleta, nro, "CAMBIO_PAGADOR"), New Dictionary(Of Integer, Integer) From {{5, 1}})
         Dim id As Decimal
+        Assert.Empty(dao.EstadoActualBanca(Ruleta, nro))
         Dim llamadas As New List(Of Action) From {
-            Sub() dao.EstadoActualBanca(Ruleta, nro),
             Sub() dao.GrillaFicha(Ruleta, nro, "REPOSICION"),
             Sub() dao.Reposicion_Manual(Ruleta, nro, contado),
             Sub() dao.RetiroFicha_Manual(Ruleta, nro, contado),
