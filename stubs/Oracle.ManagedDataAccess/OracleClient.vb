@@ -141,10 +141,9 @@ Namespace Oracle.ManagedDataAccess.Client
             Return New OracleDataReader(ToNpgsql().ExecuteReader())
         End Function
 
-        ' Runs the command; a procedure's result row fills its output parameters by name.
+        ' Runs the procedure; its result row fills its output parameters by name.
         Public Function ExecuteNonQuery() As Integer
             Using reader = ToNpgsql().ExecuteReader()
-                If CommandType <> CommandType.StoredProcedure Then Return reader.RecordsAffected
                 If reader.Read() Then
                     For Each p In Parameters.Where(Function(x) x.Direction <> ParameterDirection.Input)
                         For i = 0 To reader.FieldCount - 1

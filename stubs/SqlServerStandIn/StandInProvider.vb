@@ -13,14 +13,6 @@ Public NotInheritable Class StandInFactory
     Public Overrides Function CreateConnection() As DbConnection
         Return New StandInConnection
     End Function
-
-    Public Overrides Function CreateCommand() As DbCommand
-        Return New StandInCommand
-    End Function
-
-    Public Overrides Function CreateParameter() As DbParameter
-        Return New StandInParameter
-    End Function
 End Class
 
 Public Class StandInConnection

@@ -5,7 +5,6 @@
 -- as database.schema.function. Starting data is in 02_datos.sql.
 
 CREATE SCHEMA apicentral;
-CREATE SCHEMA apifloor;
 CREATE SCHEMA pkg_octa_loyalty;
 CREATE SCHEMA pkg_octa_cashless;
 CREATE SCHEMA pkg_octa_reception;
@@ -42,23 +41,12 @@ CREATE TABLE apicentral.v_octa_players (
 -- One row per card, with its balances. card_status: Active, Inactive, Blocked.
 CREATE TABLE apicentral.v_octa_cards (
     card_number        varchar(100) PRIMARY KEY,
-    internal_number    varchar(100),
-    printed_number     varchar(100),
-    card_type_id       integer,
-    card_type          varchar(50),
-    card_status_id     integer,
     card_status        varchar(20) NOT NULL,
     player_id          bigint NOT NULL REFERENCES apicentral.v_octa_players,
     points             numeric(14,2) NOT NULL DEFAULT 0,
     cashable           numeric(14,2) NOT NULL DEFAULT 0,
     promotional        numeric(14,2) NOT NULL DEFAULT 0
 );
-
--- The floor's view of the cards.
-CREATE VIEW apifloor.v_octa_cards AS
-    SELECT card_number, internal_number, printed_number, card_type_id, card_type,
-           card_status_id, card_status, player_id
-    FROM apicentral.v_octa_cards;
 
 -- kind: POINTS (applied at once) or CASHABLE (pending until commit). status: P pending,
 -- C committed, R rolled back.

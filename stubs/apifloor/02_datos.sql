@@ -11,13 +11,12 @@ VALUES
     (1004, 'TARJETA', NULL, 'PRUEBA', '2000-01-01', 1, 1, 'PARAGUAYA', 'CI', '1', NULL, 'PARAGUAY', 'ASUNCION');
 
 INSERT INTO apicentral.v_octa_cards
-    (card_number, internal_number, printed_number, card_type_id, card_type, card_status_id, card_status,
-     player_id, points, cashable, promotional)
+    (card_number, card_status, player_id, points, cashable, promotional)
 VALUES
-    ('6001000001', '6001000001', '6001000001', 1, 'GOLD', 1, 'Active', 1001, 15000, 250000, 50000),
-    ('6001000002', '6001000002', '6001000002', 2, 'SILVER', 2, 'Inactive', 1002, 3000, 0, 0),
-    ('6001000003', '6001000003', '6001000003', 2, 'SILVER', 3, 'Blocked', 1003, 800, 10000, 0),
-    ('1', '1', '1', 3, 'PRUEBA', 1, 'Active', 1004, 0, 0, 0);
+    ('6001000001', 'Active', 1001, 15000, 250000, 50000),
+    ('6001000002', 'Inactive', 1002, 3000, 0, 0),
+    ('6001000003', 'Blocked', 1003, 800, 10000, 0),
+    ('1', 'Active', 1004, 0, 0, 0);
 
 INSERT INTO apicentral.octa_prizes (prize_code, description, points) VALUES
     (1, 'BEBIDA', 500),
