@@ -19,8 +19,11 @@ Module modFunciones
         Da.SelectCommand = Cmd
         db.Open()
         Dim Dt As New DataTable
-        Da.Fill(Dt)
-        db.Close()
+        Try
+            Da.Fill(Dt)
+        Finally
+            db.Close()
+        End Try
         Return Dt
 
     End Function
@@ -33,8 +36,11 @@ Module modFunciones
         Dim Cmd = New SqlCommand(sinsql, db)
         Cmd.CommandTimeout = 0
         db.Open()
-        Cmd.ExecuteNonQuery()
-        db.Close()
+        Try
+            Cmd.ExecuteNonQuery()
+        Finally
+            db.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' query must be a LINQ to SQL IQueryable from ctx, and the generated command must be a

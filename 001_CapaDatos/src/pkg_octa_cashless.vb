@@ -15,8 +15,8 @@ Public Class pkg_octa_cashless
     ''' <summary>
     ''' Returns the cashable balance from the package function, or 0 when the query returns no row.
     ''' </summary>
-    Public Function get_cashable_balance(p_card_number As String, p_terminal_id As Integer, p_terminal_type As Integer) As Integer
-        Dim nSaldo As Integer
+    Public Function get_cashable_balance(p_card_number As String, p_terminal_id As Integer, p_terminal_type As Integer) As Double
+        Dim nSaldo As Double
         Dim sConexion As String
 
         sConexion = cnn.sConexionString_local()
@@ -53,9 +53,9 @@ Public Class pkg_octa_cashless
 
                 While (odr.Read)
                     row = odr.GetValue(0)
-                    ' The value passes through its string form into an Integer, so a fractional
-                    ' balance is rounded: "12.7" becomes 13. A database null cannot convert and
-                    ' ends in the exception below.
+                    ' The value passes through its string form into a Double, so a fractional
+                    ' balance keeps its cents. A database null cannot convert and ends in the
+                    ' exception below.
                     nSaldo = row.ToString()
                 End While
             Catch ex As Exception
@@ -72,10 +72,10 @@ Public Class pkg_octa_cashless
 
     ''' <summary>
     ''' This has the same query shape as get_cashable_balance, against the promotional balance
-    ''' function, and the same rounding and empty-result rules apply.
+    ''' function, and the same conversion and empty-result rules apply.
     ''' </summary>
-    Public Function get_promotional_balance(p_card_number As String, p_terminal_id As Integer, p_terminal_type As Integer) As Integer
-        Dim nSaldo As Integer
+    Public Function get_promotional_balance(p_card_number As String, p_terminal_id As Integer, p_terminal_type As Integer) As Double
+        Dim nSaldo As Double
         Dim sConexion As String
 
         sConexion = cnn.sConexionString_local()
@@ -184,8 +184,9 @@ Public Class pkg_octa_cashless
         OraCommand.Parameters.Add(prm_9)
 
         Me.cnn.ExecuteProcedureNew2(OraCommand, SP_Name, eTname.local)
-        ' The output id is reduced to a Boolean. Any nonzero id gives True, which Visual Basic
-        ' converts to -1, and zero gives 0. The caller gets this flag, not the id.
+        ' The id reaches the caller through p_transaction_id. The return is a flag: any nonzero
+        ' id gives True, which Visual Basic converts to -1, and zero gives 0.
+        p_transaction_id = prm_9.Value
         resp = (CBool(prm_9.Value))
 
         Return (CType(resp, Integer))
@@ -239,7 +240,7 @@ Public Class pkg_octa_cashless
 
         arrPrm(5) = New OracleParameter()
         arrPrm(5).ParameterName = "p_transaction_id"
-        arrPrm(5).OracleDbType = OracleDbType.Long
+        arrPrm(5).OracleDbType = OracleDbType.Int64
         arrPrm(5).Direction = ParameterDirection.Output
 
         cnn.ExecuteProcedureNew(OraCommand, SP_Name, arrPrm, eTname.local)
@@ -247,6 +248,7 @@ Public Class pkg_octa_cashless
         ' Index 5 is p_transaction_id when the helper adds arrPrm in array order. The value goes
         ' through its text form, so non-numeric text fails the Long conversion.
         cashable_to_card = (OraCommand.Parameters(5).Value).ToString
+        p_transaction_id = cashable_to_card
 
     End Function
 

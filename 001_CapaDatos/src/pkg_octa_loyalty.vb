@@ -12,8 +12,8 @@ Public Class pkg_octa_loyalty
 
 
     ''' <summary>
-    ''' Hands out a prize. The return follows the same flag rule as cashable_to_card2 and is not the
-    ''' prize history id.
+    ''' Hands out a prize. The return follows the same flag rule as cashable_to_card2; the prize
+    ''' history id reaches the caller through p_prize_history_id.
     ''' </summary>
     Public Function deliver_prize(p_terminal_id As Integer, p_terminal_type As Integer, p_card_number As String, p_prize_code As Integer, p_quantity As Double, ByRef p_prize_history_id As Integer) As Integer
 
@@ -65,7 +65,7 @@ Public Class pkg_octa_loyalty
 
         Dim prm_6 As New OracleParameter
         prm_6.ParameterName = "p_prize_history_id"
-        prm_6.OracleDbType = OracleDbType.Long
+        prm_6.OracleDbType = OracleDbType.Int64
         prm_6.Direction = ParameterDirection.Output
 
         ' Parameters bind by position, so this Add order must match the procedure's parameter
@@ -79,6 +79,7 @@ Public Class pkg_octa_loyalty
 
         Me.cnn.ExecuteProcedureNew2(OraCommand, SP_Name, eTname.local)
         ' Any nonzero p_prize_history_id gives True, which is returned as -1; zero returns 0.
+        p_prize_history_id = prm_6.Value
         resp = (CBool(prm_6.Value))
 
         Return (CType(resp, Integer))
@@ -151,19 +152,24 @@ Public Class pkg_octa_loyalty
 
         arrPrm(5) = New OracleParameter()
         arrPrm(5).ParameterName = "p_transaction_id"
-        arrPrm(5).OracleDbType = OracleDbType.Long
+        arrPrm(5).OracleDbType = OracleDbType.Int64
         arrPrm(5).Direction = ParameterDirection.Output
         arrPrm(5).Value = Nothing
 
 
         ' AddRange keeps array order, so Parameters(5) below is p_transaction_id.
         OraCommand.Parameters.AddRange(arrPrm)
-        OraCommand.ExecuteNonQuery()
+        Try
+            OraCommand.ExecuteNonQuery()
 
 
-        ' The id is converted through its text form into a Long, so non-numeric text fails the
-        ' conversion.
-        adjust_loyalty_account2 = (OraCommand.Parameters(5).Value).ToString
+            ' The id is converted through its text form into a Long, so non-numeric text fails the
+            ' conversion.
+            adjust_loyalty_account2 = (OraCommand.Parameters(5).Value).ToString
+            p_transaction_id = adjust_loyalty_account2
+        Finally
+            Ora.Close()
+        End Try
 
     End Function
 
@@ -238,11 +244,14 @@ Public Class pkg_octa_loyalty
 
         ' Parameters are bound by position, so prm_0 through prm_5 must keep the procedure's
         ' order.
-        OraCommand.ExecuteNonQuery()
+        Try
+            OraCommand.ExecuteNonQuery()
 
-        ' The output is read before Ora.Close, while the connection is still open.
-        adjust_loyalty_account = (OraCommand.Parameters(5).Value).ToString
-        Ora.Close()
+            ' The output is read before Ora.Close, while the connection is still open.
+            adjust_loyalty_account = (OraCommand.Parameters(5).Value).ToString
+        Finally
+            Ora.Close()
+        End Try
 
     End Function
 

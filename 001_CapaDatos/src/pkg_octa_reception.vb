@@ -80,6 +80,7 @@ Public Class pkg_octa_reception
                     .Parameters.Add("p_postal_code", OracleDbType.Varchar2).Value = p_player.p_postal_code
                     .ExecuteNonQuery()
                 End With
+                return_value = True
 
             Catch ex As Exception
                 ' Callers get only a plain Exception whose message starts with "Error: "; the
@@ -121,11 +122,11 @@ Public Class pkg_octa_reception
                 .Parameters.Add("p_terminal_id", OracleDbType.Int32).Value = p_terminal_id
                 .Parameters.Add("p_terminal_type", OracleDbType.Int16).Value = p_terminal_type
                 .Parameters.Add("p_currency_code", OracleDbType.Int16).Value = p_currency_code
-                .Parameters.Add("p_amount", OracleDbType.Int32).Value = p_amount
+                .Parameters.Add("p_amount", OracleDbType.Decimal).Value = p_amount
                 .Parameters.Add("p_card_number", OracleDbType.Varchar2).Value = p_card_number
                 ' An output parameter has no value until ExecuteNonQuery returns, so it is read
                 ' only after the call.
-                .Parameters.Add("p_transaction_id", OracleDbType.Int16).Direction = ParameterDirection.Output
+                .Parameters.Add("p_transaction_id", OracleDbType.Int32).Direction = ParameterDirection.Output
             End With
 
             Try

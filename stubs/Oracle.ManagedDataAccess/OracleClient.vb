@@ -2,7 +2,9 @@
 ' Only the members CapaDatos calls, running on PostgreSQL through Npgsql: ":name" placeholders
 ' become Npgsql parameters, and a stored procedure call "schema.package.proc" runs as
 ' SELECT * FROM schema.package.proc(inputs), whose result row fills the output parameters by name.
-' Inputs are bound as untyped text, so PostgreSQL converts them to each function's own types.
+' Inputs are bound as untyped text, so PostgreSQL converts them to each function's own types. A
+' parameter with a declared OracleDbType is first converted to that type, inputs and outputs alike,
+' as the client does: whole-number types round or overflow, and LONG (a character type) is text.
 Imports System.Globalization
 Imports System.Text.RegularExpressions
 
@@ -48,7 +50,7 @@ Namespace Oracle.ManagedDataAccess.Client
 
     Public Class OracleParameter
         Public Property ParameterName As String
-        Public Property OracleDbType As OracleDbType
+        Public Property OracleDbType As OracleDbType?
         Public Property Direction As ParameterDirection = ParameterDirection.Input
         Public Property Value As Object
         Public Property Size As Integer
@@ -106,15 +108,29 @@ Namespace Oracle.ManagedDataAccess.Client
             Me.Connection = connection
         End Sub
 
+        ' A value converted to the parameter's declared type; as it is when none was declared.
+        Private Shared Function Typed(p As OracleParameter, value As Object) As Object
+            If value Is Nothing OrElse value Is DBNull.Value OrElse Not p.OracleDbType.HasValue Then Return value
+            Select Case p.OracleDbType.Value
+                Case OracleDbType.Int16 : Return Convert.ToInt16(value, CultureInfo.InvariantCulture)
+                Case OracleDbType.Int32 : Return Convert.ToInt32(value, CultureInfo.InvariantCulture)
+                Case OracleDbType.Int64 : Return Convert.ToInt64(value, CultureInfo.InvariantCulture)
+                Case OracleDbType.Decimal : Return Convert.ToDecimal(value, CultureInfo.InvariantCulture)
+                Case OracleDbType.Long, OracleDbType.Varchar2 : Return Convert.ToString(value, CultureInfo.InvariantCulture)
+            End Select
+            Return value
+        End Function
+
         ' Untyped text binding lets PostgreSQL pick each function's parameter type, as Oracle converts binds.
         Private Shared Function Bind(p As OracleParameter, name As String) As NpgsqlParameter
             Dim np As New NpgsqlParameter(name, NpgsqlTypes.NpgsqlDbType.Unknown)
-            If p.Value Is Nothing OrElse p.Value Is DBNull.Value Then
+            Dim value = Typed(p, p.Value)
+            If value Is Nothing OrElse value Is DBNull.Value Then
                 np.Value = DBNull.Value
-            ElseIf TypeOf p.Value Is Date Then
-                np.Value = CDate(p.Value).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+            ElseIf TypeOf value Is Date Then
+                np.Value = CDate(value).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
             Else
-                np.Value = Convert.ToString(p.Value, CultureInfo.InvariantCulture)
+                np.Value = Convert.ToString(value, CultureInfo.InvariantCulture)
             End If
             Return np
         End Function
@@ -147,7 +163,7 @@ Namespace Oracle.ManagedDataAccess.Client
                 If reader.Read() Then
                     For Each p In Parameters.Where(Function(x) x.Direction <> ParameterDirection.Input)
                         For i = 0 To reader.FieldCount - 1
-                            If String.Equals(reader.GetName(i), p.ParameterName, StringComparison.OrdinalIgnoreCase) Then p.Value = reader.GetValue(i)
+                            If String.Equals(reader.GetName(i), p.ParameterName, StringComparison.OrdinalIgnoreCase) Then p.Value = Typed(p, reader.GetValue(i))
                         Next
                     Next
                 End If

@@ -49,9 +49,9 @@ CREATE TABLE apicentral.v_octa_cards (
 );
 
 -- kind: POINTS (applied at once) or CASHABLE (pending until commit). status: P pending,
--- C committed, R rolled back.
+-- C committed, R rolled back. Ids go on from a system in use, past what 16 bits hold.
 CREATE TABLE apicentral.octa_transactions (
-    transaction_id     bigint GENERATED ALWAYS AS IDENTITY PRIMARY KEY,
+    transaction_id     bigint GENERATED ALWAYS AS IDENTITY (START WITH 100001) PRIMARY KEY,
     card_number        varchar(100) NOT NULL REFERENCES apicentral.v_octa_cards,
     terminal_id        integer,
     terminal_type      integer,

@@ -35,6 +35,7 @@ Public Class CardSystemTests
         Dim id As Integer
         Dim antes = loyalty.get_card_balance(Activa)
         Assert.Equal(-1, loyalty.deliver_prize(7, 1, Activa, 1, 2, id))
+        Assert.True(id > 0)
         Assert.Equal(antes - 1000, loyalty.get_card_balance(Activa))
     End Sub
 
@@ -43,12 +44,17 @@ Public Class CardSystemTests
         Dim antes = cashless.get_cashable_balance(Activa, 7, 1)
         Assert.Equal(50000, cashless.get_promotional_balance(Activa, 7, 1))
         Dim id As Integer
-        Assert.True(cashless.cashable_to_card(7, 1, 1, 1000, Activa, id) > 0)
+        Dim primera = cashless.cashable_to_card(7, 1, 1, 1000, Activa, id)
+        Assert.True(primera > 0)
         Assert.Equal(-1, cashless.cashable_to_card2(7, 1, 1, 2000, Activa, id))
+        Assert.True(id > primera)
+        ' Transaction ids here are past 32767, as on a system in use.
         Dim transaccion = reception.cashable_to_card(7, 1, 1, 5000, Activa)
         Assert.Equal(antes, cashless.get_cashable_balance(Activa, 7, 1))
         reception.commit_transaction(7, 1, transaccion)
         Assert.Equal(antes + 5000, cashless.get_cashable_balance(Activa, 7, 1))
+        reception.commit_transaction(7, 1, reception.cashable_to_card(7, 1, 1, 12.5, Activa))
+        Assert.Equal(antes + 5012.5, cashless.get_cashable_balance(Activa, 7, 1))
     End Sub
 
     <Fact>
@@ -62,7 +68,7 @@ Public Class CardSystemTests
     Public Sub Editing_A_Player_Changes_What_The_Card_Shows()
         Dim jugador As New Player With {.p_player_id = 1003, .p_first_name = "PEDRO", .p_middle_name = "LUIS", .p_last_name = "RAMIREZ",
             .p_birthday = New Date(1969, 11, 2), .p_sex_id = 1, .p_marital_status_id = 1, .p_idencard_type = "CI", .p_idencard_number = "1234567"}
-        reception.Edit_player(jugador)
+        Assert.True(reception.Edit_player(jugador))
         Assert.Equal("LUIS", New DAO_V_Octa_cards().GetClienteDocumento("1234567", "CI").middle_name)
     End Sub
 End Class
