@@ -26,6 +26,7 @@ Public Class frmAgregarProducto
         oTeclado.lblPantalla.Text = Cantidad
         oTeclado.lblTexto.Text = "INGRESAR CANTIDAD"
         oTeclado.ShowDialog()
+        oTeclado.Dispose()
         ' The keypad reports cancel as the text "CANCELAR"; the quantity stays as it was.
         If oTeclado.Valor = "CANCELAR" Then Exit Sub
         Cantidad = CInt(oTeclado.Valor)

@@ -68,6 +68,7 @@ Public Class frmApertura
                 T.Tag = txtLegSupervisor.Text
                 T.Valor = txtLegSupervisor.Text
                 T.ShowDialog()
+                T.Dispose()
 
                 ' "CANCELAR" from the keypad leaves the previous number, name and Tags as they
                 ' were.
@@ -91,6 +92,7 @@ Public Class frmApertura
                 T.lblPantalla.Text = txtLegPagador.Text
                 T.Valor = txtLegPagador.Text
                 T.ShowDialog()
+                T.Dispose()
 
                 If T.Valor = "CANCELAR" Then Exit Sub
 

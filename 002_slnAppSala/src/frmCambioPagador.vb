@@ -47,6 +47,7 @@ Public Class frmCambioPagador
             ' Four digits caps a chip count at 9999.
             oFrm.MaxText = 4
             oFrm.ShowDialog()
+            oFrm.Dispose()
             ' "CANCELAR" is what the keypad returns on cancel. The row and the total stay
             ' unchanged.
             If oFrm.Valor = "CANCELAR" Then
@@ -75,7 +76,7 @@ Public Class frmCambioPagador
             For Each ficha As DataGridViewRow In grdFicha.Rows
                 oTemp.ID = pPlanilla.Id
                 oTemp.Ficha = Integer.Parse(ficha.Cells(0).Value)
-                oTemp.cantidad = Integer.Parse(ficha.Cells(2).Value)
+                oTemp.cantidad = Integer.Parse(ficha.Cells(2).Value, Globalization.NumberStyles.AllowThousands)
                 lTemp.Add(oTemp)
                 ' A fresh object is needed on each pass. Reusing one would leave every list entry
                 ' pointing at the last row's values.
@@ -111,6 +112,7 @@ Public Class frmCambioPagador
             oFrmPass.Tag = txtLegPagador.Text
             oFrmPass.Valor = txtLegPagador.Text
             oFrmPass.ShowDialog()
+            oFrmPass.Dispose()
 
             'control
             If oFrmPass.Valor = "CANCELAR" Then

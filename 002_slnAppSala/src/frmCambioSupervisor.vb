@@ -29,6 +29,7 @@ Public Class frmCambioSupervisor
             frm.Tag = txtLegSupervisor.Text
             frm.Valor = txtLegSupervisor.Text
             frm.ShowDialog()
+            frm.Dispose()
 
             ' frmTeclado signals cancellation with the text "CANCELAR"; the previous entry, name
             ' and Accept state stay unchanged.

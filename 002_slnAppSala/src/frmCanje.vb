@@ -83,6 +83,7 @@ Public Class frmCanje
             sMensaje = "DESEA CONFIRMAR LA VENTA DE GS. " & txtPantalla.Text
             oFrmMensaje.sMensaje = sMensaje
             oFrmMensaje.ShowDialog()
+            oFrmMensaje.Dispose()
 
             If (oFrmMensaje.bConfirmar) Then
                 Dim oMesaJuego As New DAO_MESAJUEGO
@@ -119,6 +120,7 @@ Public Class frmCanje
         oTeclado.lblPantalla.Text = txtPantalla.Text
         oTeclado.lblTexto.Text = "Ingresar Monto de Canje"
         oTeclado.ShowDialog()
+        oTeclado.Dispose()
 
         ' Cancelling the keypad leaves the current amount unchanged.
         If (oTeclado.Valor = "CANCELAR") Then Exit Sub
@@ -127,6 +129,7 @@ Public Class frmCanje
             sMonto = CDbl(oTeclado.Valor)
             txtPantalla.Text = Format(sMonto, "##,##0")
         Else
+            sMonto = 0
             txtPantalla.Text = ""
         End If
 

@@ -87,12 +87,14 @@ Public Class frmCargaPunto
         oTeclado.lblPantalla.Text = 0
         oTeclado.lblTexto.Text = "Ingresar Cantidad  Puntos"
         oTeclado.ShowDialog()
+        oTeclado.Dispose()
         ' The keypad reports cancel as the text "CANCELAR"; an empty entry does nothing.
         If oTeclado.Valor = "CANCELAR" Then Return
         If oTeclado.Valor <> "" Then
             Dim oFrmMsg As New frmMensajes
-            oFrmMsg.sMensaje = "DESEA CONFIRMAR LA CARGA DE " & ControlChars.NewLine & ControlChars.NewLine & String.Format(oTeclado.Valor, "##,##0") & " PUNTOS. "
+            oFrmMsg.sMensaje = "DESEA CONFIRMAR LA CARGA DE " & ControlChars.NewLine & ControlChars.NewLine & Format(CDbl(oTeclado.Valor), "##,##0") & " PUNTOS. "
             oFrmMsg.ShowDialog()
+            oFrmMsg.Dispose()
             If oFrmMsg.bConfirmar Then
                 Dim pp As New CapaDatos.pkg_octa_loyalty
                 Dim oInterfaz As New CapaDatos.DAO_V_Octa_cards
@@ -134,6 +136,7 @@ Public Class frmCargaPunto
                     Dim ofMNsj As New frmMensajes
                     ofMNsj.sMensaje = "PROCESADO CORRECTAMENTE *** DESEA SEGUIR CARGANDO PUNTOS. "
                     ofMNsj.ShowDialog()
+                    ofMNsj.Dispose()
                     ' Declining closes the screen; accepting clears it for the next card.
                     If ofMNsj.bConfirmar = False Then
                         Me.Close()
@@ -143,7 +146,7 @@ Public Class frmCargaPunto
 
                 Catch ex As Exception
                     oJonavia.logError = ex.Message
-                    z.ActualizarRegistoOctavia(oJonavia)
+                    If oJonavia.id_Registro > 0 Then z.ActualizarRegistoOctavia(oJonavia)
                     CapaDatos.CLogging.Log(ex.Message & " ; ")
                     MessageBox.Show(ex.Message.ToString, sVersion)
                 End Try
@@ -163,9 +166,10 @@ Public Class frmCargaPunto
     End Sub
 
     Private Sub txtTarjeta_KeyUp(sender As Object, e As KeyEventArgs) Handles txtTarjeta.KeyUp
-        ' Any key clears the looked-up card, so an award only goes to a number confirmed by a
-        ' completed Enter lookup.
+        ' Any key clears the looked-up card and hides the award button, so an award only goes to
+        ' a number confirmed by a completed Enter lookup.
         sTarjetaBanda = ""
+        btnAgregarPuntos.Visible = False
         If e.KeyCode = Keys.Enter Then
             ' Removes the ; and ? characters a card swipe puts around the number before the
             ' lookup.

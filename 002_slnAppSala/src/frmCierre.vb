@@ -12,6 +12,7 @@ Public Class frmCierre
             dMontoTotal += (Fila.CANTIDAD * Fila.DENOMINACION)
         Next
         lblTotal.Text = Format(dMontoTotal, "##,##0")
+        btnAceptar.Enabled = dMontoTotal > 0
 
     End Sub
 
@@ -32,6 +33,7 @@ Public Class frmCierre
             frm.MaxText = 4
 
             frm.ShowDialog()
+            frm.Dispose()
 
 
             ' The keypad reports a cancel through Valor, leaving the row and total unchanged.
@@ -66,7 +68,7 @@ Public Class frmCierre
             For Each Fila As DataGridViewRow In grdFicha.Rows
                 itmDetalle.ID = pPlanilla.Id
                 itmDetalle.Ficha = Integer.Parse(Fila.Cells(0).Value)
-                itmDetalle.cantidad = Integer.Parse(Fila.Cells(2).Value)
+                itmDetalle.cantidad = Integer.Parse(Fila.Cells(2).Value, Globalization.NumberStyles.AllowThousands)
                 lstDetalle.Add(itmDetalle)
                 ' A new instance per row keeps each list entry a separate object.
                 itmDetalle = New CapaDatos.tmpDetalle_Mov_Banca

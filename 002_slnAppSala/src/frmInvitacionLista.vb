@@ -44,7 +44,8 @@ Public Class frmInvitacionLista
         Try
             For Each archivo As String In listaArchivos
                 ' A file that fails to load ends the loop, so no later files are added.
-                misImagen.Images.Add(Image.FromFile(archivo))
+                ' Read from memory, so the file is not held open while the image lives.
+                misImagen.Images.Add(Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(archivo))))
             Next
         Catch ex As Exception
             MessageBox.Show("XXXXXXXXXXXXXXXXX")
@@ -88,6 +89,7 @@ Public Class frmInvitacionLista
                 frmcante.Cantidad = 1
                 frmcante.Valor = ""
                 frmcante.ShowDialog()
+                frmcante.Dispose()
                 If frmcante.Valor = "CANCELAR" Then
                     Exit Sub
                 End If

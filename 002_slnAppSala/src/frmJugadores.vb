@@ -154,13 +154,13 @@ Public Class frmJugadores
         End Select
     End Sub
     ''' <summary>
-    ''' Single throws when no player holds the index, or when more than one does. BORRAR, PUNTOS and
-    ''' VENTA therefore need an occupied seat with a unique INDICE.
+    ''' Nothing when no player holds the index, so BORRAR, PUNTOS and VENTA do nothing on an empty
+    ''' seat; SingleOrDefault throws when more than one does.
     ''' </summary>
     Public Function ObtenerJugador(indice As String) As Jugador
         Dim query As Jugador = (From A In lstJugadores
                                       Where A.INDICE = indice
-                                      Select A).Single()
+                                      Select A).SingleOrDefault()
         Return query
 
     End Function
@@ -236,6 +236,7 @@ Public Class frmJugadores
         ' The card form gets this same list instance, not a copy.
         frmIngCarta.lstJugadores = Me.lstJugadores
         frmIngCarta.ShowDialog()
+        frmIngCarta.Dispose()
 
 
         ' An empty NOMBRE means the card dialog seated no one. The list and the seat change only
@@ -256,19 +257,21 @@ Public Class frmJugadores
 
         Dim jugaEliminar As New Jugador
 
-        ' This runs before the Try, so an empty seat's exception is not caught by this handler.
         jugaEliminar = ObtenerJugador(indiceJug)
+        If jugaEliminar Is Nothing Then Exit Sub
         Try
             Dim daoMesa As New DAO_MESAJUEGO
 
-            ' The player is dropped from the list and the screen before the database delete. If
-            ' DeleteJugador throws, the empty Catch keeps the seat shown as empty.
+            ' The database delete runs first. If DeleteJugador throws, the player stays in the
+            ' list and on the screen, and the error is shown.
+            daoMesa.DeleteJugador(jugaEliminar)
             lstJugadores.Remove(jugaEliminar)
             LimpiarJugadores(jugaEliminar)
 
-            daoMesa.DeleteJugador(jugaEliminar)
             boton.Visible = True
         Catch ex As Exception
+            CLogging.Log(ex.Message & " ; ")
+            MessageBox.Show(ex.Message.ToString, sVersion)
         End Try
 
 
@@ -291,12 +294,14 @@ Public Class frmJugadores
 
 
         jugCarga = ObtenerJugador(indiceJug)
+        If jugCarga Is Nothing Then Exit Sub
 
         frmKeybod.MaxText = 20
         frmKeybod.Valor = 0
         frmKeybod.lblPantalla.Text = 0
         frmKeybod.lblTexto.Text = "Ingresar Cantidad  Puntos"
         frmKeybod.ShowDialog()
+        frmKeybod.Dispose()
 
         ' The keypad returns "CANCELAR" on cancel. An empty value also skips the load.
         If frmKeybod.Valor = "CANCELAR" Then
@@ -305,8 +310,9 @@ Public Class frmJugadores
         '=========================================================
         If frmKeybod.Valor <> "" Then
             Dim frmMensaje As New frmMensajes
-            frmMensaje.sMensaje = "DESEA CONFIRMAR LA CARGA DE " & vbCrLf & vbCrLf & String.Format(frmKeybod.Valor, "##,##0") & " PUNTOS. "
+            frmMensaje.sMensaje = "DESEA CONFIRMAR LA CARGA DE " & vbCrLf & vbCrLf & Format(CDbl(frmKeybod.Valor), "##,##0") & " PUNTOS. "
             frmMensaje.ShowDialog()
+            frmMensaje.Dispose()
             If frmMensaje.bConfirmar = True Then
 
 
@@ -344,6 +350,7 @@ Public Class frmJugadores
                     Dim frmMensajePunto As New frmMensajes
                     frmMensajePunto.sMensaje = "PROCESADO CORRECTAMENTE!!!!!"
                     frmMensajePunto.ShowDialog()
+                    frmMensajePunto.Dispose()
 
 
                     ' Declining the success message closes the whole player screen, not just the
@@ -355,6 +362,8 @@ Public Class frmJugadores
 
                 Catch ex As Exception
                     octaTran.logError = ex.Message
+                    ' Only a record already saved is marked with the error.
+                    If octaTran.id_Registro > 0 Then ObjMesa.ActualizarRegistoOctavia(octaTran)
                     CLogging.Log(ex.Message & " ; ")
                     MessageBox.Show(ex.Message.ToString, sVersion)
                 End Try
@@ -386,10 +395,12 @@ Public Class frmJugadores
 
         ' Opens the redemption screen for the player in this seat.
         Dim jugaCanje As Jugador = ObtenerJugador(indiceJug)
+        If jugaCanje Is Nothing Then Exit Sub
         Dim frmJugCanje As New frmCanje
 
         frmJugCanje.Jug = jugaCanje
         frmJugCanje.ShowDialog()
+        frmJugCanje.Dispose()
 
     End Sub
 End Class

@@ -2,8 +2,8 @@ Imports CapaDatos
 
 Public Class frmLeerTarjetaMagnetica
     ''' <summary>
-    ''' Callers read jugaAdd after the form closes; cancel and every rejection leave its fields
-    ''' empty.
+    ''' Callers read jugaAdd after the form closes; cancel, every rejection and every error leave
+    ''' its fields empty.
     ''' </summary>
     Public jugaAdd As New Jugador
     Public lstJugadores As List(Of Jugador)
@@ -47,7 +47,7 @@ Public Class frmLeerTarjetaMagnetica
                         jugaAdd.TARJETA_NUEMRO = sTrack2
 
                         dBalence = paquete.get_card_balance(sTrack2)
-                        dBalence = Format(dBalence, "##,##0")
+                        jugaAdd.PUNTOS = Format(dBalence, "##,##0")
                     End If
 
                     ' Only the exact, case-sensitive status "Active" seats the player; jugaAdd was
@@ -72,6 +72,7 @@ Public Class frmLeerTarjetaMagnetica
             End If
         Catch ex As Exception
             ' The form stays open after an error so staff can retry.
+            LIMPIAR()
             CLogging.Log(ex.Message & " ; ")
             MessageBox.Show(ex.Message.ToString, sVersion)
         End Try

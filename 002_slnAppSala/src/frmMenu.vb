@@ -51,7 +51,7 @@ Public Class frmMenu
 
     Private Sub btnMenu_Click(sender As Object, e As EventArgs) Handles btnCambioPagador.Click, btnCambioSupervisor.Click, btnOperacionBanca.Click, btnRetiroStaker.Click, btnSalir.Click, btnCierre.Click, btnCanje.Click, btnSolicitarInvitacion.Click, btnCargaPunto.Click, btnInvitacion.Click
         Dim btn As Button = CType(sender, Button)
-        Dim frmHijo As New Form
+        Dim frmHijo As Form = Nothing
         Try
             ' Dispatch is by control Name with no Case Else, so renaming a button in the designer
             ' makes its click do nothing.
@@ -62,6 +62,7 @@ Public Class frmMenu
                 Case "btnCambioPagador"
                     Dim objCambiarPagador As New frmCambioPagador()
                     objCambiarPagador.ShowDialog()
+                    objCambiarPagador.Dispose()
                     ' The labels are reread only when the child form reports the change was saved.
                     If objCambiarPagador.bProcesado Then
                         Call InicializarTitulos()
@@ -69,12 +70,14 @@ Public Class frmMenu
                 Case "btnCambioSupervisor"
                     Dim objCambiarSupervisor As New frmCambioSupervisor()
                     objCambiarSupervisor.ShowDialog()
+                    objCambiarSupervisor.Dispose()
                     If objCambiarSupervisor.Procesado = "SI" Then
                         Call InicializarTitulos()
                     End If
                 Case "btnCierre"
                     Dim objCierre As New frmCierre()
                     objCierre.ShowDialog()
+                    objCierre.Dispose()
                     ' After a successful close the buttons stay disabled while this form is open,
                     ' since nothing here re-enables them.
                     If objCierre.bProcesado Then
@@ -83,9 +86,11 @@ Public Class frmMenu
                 Case "btnOperacionBanca"
                     Dim objMenuBanca As New frmMenuBanca()
                     objMenuBanca.ShowDialog()
+                    objMenuBanca.Dispose()
                 Case "btnRetiroStaker"
                     Dim objRetiroSambullo As New frmRetiroSambullo()
                     objRetiroSambullo.ShowDialog()
+                    objRetiroSambullo.Dispose()
                 Case "btnSalir"
                     frmHijo = New frmCanje()
                 Case "btnSolicitarInvitacion"
@@ -98,6 +103,8 @@ Public Class frmMenu
                     frmHijo = New frmInvitacionLista()
                     frmHijo.ShowDialog()
             End Select
+            ' The exit button's frmCanje is never shown; it is released here with the others.
+            If frmHijo IsNot Nothing Then frmHijo.Dispose()
 
         Catch ex As Exception
             Log(ex.Message & " ; ")
@@ -108,5 +115,6 @@ Public Class frmMenu
     Private Sub pictureBox1_Click(sender As Object, e As EventArgs) Handles pictureBox1.Click
         Dim ofrmEstado As New frmMesaEstado()
         ofrmEstado.ShowDialog()
+        ofrmEstado.Dispose()
     End Sub
 End Class

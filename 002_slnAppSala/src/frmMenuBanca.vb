@@ -63,7 +63,7 @@ Public Class frmMenuBanca
     Private Sub btnMenu_Click(sender As Object, e As EventArgs) Handles btnRetirarFicha.Click, btnReposicion.Click, btnSalir.Click, btnConfirmarReposicion.Click, btnConfirmarRetiro.Click
 
         Dim btn = CType(sender, Button)
-        Dim frm As New Windows.Forms.Form
+        Dim frm As Windows.Forms.Form = Nothing
 
         Try
 
@@ -75,6 +75,7 @@ Public Class frmMenuBanca
 
                     Dim frmRepoFichaConfirmar As New frmReposicionConfirmar
                     frmRepoFichaConfirmar.ShowDialog()
+                    frmRepoFichaConfirmar.Dispose()
 
 
 
@@ -85,11 +86,13 @@ Public Class frmMenuBanca
                     Dim frmMsg As New frmMensajes
                     frmMsg.sMensaje = "CONFIRMAR QUE DESEAR CARGAR UNA REPOSICION MANUAL ???"
                     frmMsg.ShowDialog()
+                    frmMsg.Dispose()
 
                     ' The modal dialog has closed by now, so bConfirmar holds the user's answer.
                     If frmMsg.bConfirmar = True Then
                         Dim frmRepoFicha As New frmReposicionManual
                         frmRepoFicha.ShowDialog()
+                        frmRepoFicha.Dispose()
                     End If
 
                     Exit Select
@@ -99,17 +102,20 @@ Public Class frmMenuBanca
 
                     Dim frmRetFichaConfirmar As New frmRetiroFichaConfirmar
                     frmRetFichaConfirmar.ShowDialog()
+                    frmRetFichaConfirmar.Dispose()
                     Exit Select
                 Case "btnRetirarFicha"
 
                     Dim frmMsg As New frmMensajes
                     frmMsg.sMensaje = "CONFIRMAR QUE DESEAR CARGAR UN RETIRO DE FICHA MANUAL ???"
                     frmMsg.ShowDialog()
+                    frmMsg.Dispose()
 
                     If frmMsg.bConfirmar = True Then
 
                         Dim frmRetFichaManual As New frmRetiroFichaManual
                         frmRetFichaManual.ShowDialog()
+                        frmRetFichaManual.Dispose()
 
                     End If
 
@@ -143,6 +149,7 @@ Public Class frmMenuBanca
         Dim frm As New frmMesaEstado
 
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 #End Region

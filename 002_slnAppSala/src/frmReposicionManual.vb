@@ -14,6 +14,8 @@ Public Class frmReposicionManual
             grdFicha.Rows.Add(ficha.COD.ToString, Format(ficha.DENOMINACION, "##,##0"), Format(ficha.CANTIDAD, "##,##0"), Format(ficha.CANTIDAD * ficha.DENOMINACION, "##,##0"))
             dMontoTotal += (ficha.CANTIDAD * ficha.DENOMINACION)
         Next
+        lblTotal.Text = Format(dMontoTotal, "##,##0")
+        btnAceptar.Enabled = dMontoTotal > 0
 
     End Sub
     Private Sub grdFicha_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdFicha.CellDoubleClick
@@ -36,6 +38,7 @@ Public Class frmReposicionManual
             dSubAnt = Format(Double.Parse(grdFicha.Rows(e.RowIndex).Cells(3).Value.ToString.Replace(".", "")), "")
             Teclado.MaxText = 4
             Teclado.ShowDialog()
+            Teclado.Dispose()
 
             ' The keypad reports cancel through Valor, so the row and total stay unchanged.
             If Teclado.Valor = "CANCELAR" Then
@@ -74,7 +77,7 @@ Public Class frmReposicionManual
             For Each fila As DataGridViewRow In grdFicha.Rows
                 anticipoNew.ID = pPlanilla.Id
                 anticipoNew.Ficha = Int32.Parse(fila.Cells(0).Value)
-                anticipoNew.cantidad = Int32.Parse(fila.Cells(2).Value)
+                anticipoNew.cantidad = Int32.Parse(fila.Cells(2).Value, Globalization.NumberStyles.AllowThousands)
                 listaNew.Add(anticipoNew)
                 ' A fresh instance per row keeps list entries from sharing one object.
                 anticipoNew = New tmpDetalle_Mov_Banca

@@ -36,6 +36,7 @@ Public Class frmRetiroFichaManual
             iTotal_OLD = CDec(Format(Double.Parse(grdFicha.Rows(e.RowIndex).Cells(3).Value.ToString.Replace(".", "")), ""))
             frmNumerico.MaxText = 4
             frmNumerico.ShowDialog()
+            frmNumerico.Dispose()
             ' Cancel leaves the row and running total untouched.
             If frmNumerico.Valor = "CANCELAR" Then
                 Return

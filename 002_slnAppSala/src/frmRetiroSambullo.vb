@@ -31,6 +31,7 @@ Public Class frmRetiroSambullo
             Dim frmMsg As New frmMensajes
             frmMsg.sMensaje = "CONFIRMAR EL RETIRO DE SAMBULLO DE GS. " & lblMonto.Text & " ???"
             frmMsg.ShowDialog()
+            frmMsg.Dispose()
             If frmMsg.bConfirmar Then
                 Dim daoMESA As New DAO_MESAJUEGO
                 daoMESA.Procesar_Retiro_Sambullo(pJuego.Codigo, pMesa.Nro)

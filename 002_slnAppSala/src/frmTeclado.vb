@@ -18,7 +18,8 @@ Public Class frmTeclado
         Dim bt As Button = sender
 
 
-        If (sPantalla.Length >= MaxText And bt.Name <> "cmdBorrar" And bt.Name <> "cmdLimpiar") Then
+        ' A key that would take the entry past MaxText digits is refused; "000" adds three.
+        If (sPantalla.Length + IIf(bt.Name = "cmd000", 3, 1) > MaxText And bt.Name <> "cmdBorrar" And bt.Name <> "cmdLimpiar") Then
             Exit Sub
         End If
 

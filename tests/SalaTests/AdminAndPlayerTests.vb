@@ -49,6 +49,14 @@ Public Class AdminAndPlayerTests
         Return jug
     End Function
 
+    ''' <summary>The module state frmLogin leaves for an open table.</summary>
+    Private Sub EnLaMesa(mesa As MesaJuego)
+        pJuego = New DAO_JUEGO().GetJuego(1)
+        pMesa = mesa
+        pPlanilla = dao.GetPlanilla(1, mesa.Nro.Value)
+        pEstadoInicio = dao.InicioSesion(1, mesa.Nro.Value)
+    End Sub
+
     Private Function Linea(ficha As Integer, cantidad As Integer) As Detalle_Mov_Banca
         Return New Detalle_Mov_Banca With {.Ficha = ficha, .cantidad = cantidad}
     End Function
@@ -315,6 +323,49 @@ Public Class AdminAndPlayerTests
         dao.DeleteJugador(sentado)
         Assert.Empty(dao.lstJugadores(mesa.ID))
         Assert.Equal(2, Sentar(mesa.ID, "3").ITEM)
+    End Sub
+
+    <Fact>
+    Public Sub A_Card_Whose_Seat_Cannot_Be_Stored_Comes_Back_Empty()
+        ' The seat insert fails: the table is no longer there.
+        Dim frm As New frmLeerTarjetaMagnetica With {.lstJugadores = New List(Of Jugador)}
+        frm.jugaAdd.idMesaJuego = -1
+        frm.jugaAdd.INDICE = 1
+        frm.Show()
+        frm.txtTarjeta.Text = ";" & Activa & "?"
+        Assert.Equal(1, KeypadTests.PulsarSinEsperar(frm, "btnAceptar"))
+        Assert.Equal("", frm.jugaAdd.NOMBRE)
+        Assert.Equal("", frm.jugaAdd.TARJETA_NUEMRO)
+    End Sub
+
+    <Fact>
+    Public Sub On_frmJugadores_An_Empty_Seat_Ignores_Its_Actions_And_BORRAR_Frees_A_Seated_One()
+        Dim mesa = NuevaMesa(abrir:=True)
+        Sentar(mesa.ID, "2")
+        EnLaMesa(mesa)
+        Dim frm As New frmJugadores
+        frm.Show()
+        For Each boton In {"btnAccion1", "btnAgregar1", "btnVenta1"}
+            KeypadTests.Pulsar(frm, boton)
+        Next
+        Assert.False(frm.btnJug2.Visible)
+        KeypadTests.Pulsar(frm, "btnAccion2")
+        Assert.True(frm.btnJug2.Visible)
+        Assert.Equal("", frm.lblJugador2.Text)
+        Assert.Empty(dao.lstJugadores(mesa.ID))
+    End Sub
+
+    <Fact>
+    Public Sub On_frmCargaPunto_A_Key_After_The_Card_Lookup_Takes_The_Award_Away()
+        EnLaMesa(NuevaMesa(abrir:=True))
+        Dim frm As New frmCargaPunto
+        frm.Show()
+        frm.txtTarjeta.Text = ";" & Activa & "?"
+        KeypadTests.Tecla(frm.txtTarjeta, Keys.Enter)
+        Assert.StartsWith("JUAN ", frm.Controls.Find("lblNombre", True)(0).Text)
+        Assert.True(frm.btnAgregarPuntos.Visible)
+        KeypadTests.Tecla(frm.txtTarjeta, Keys.D1)
+        Assert.False(frm.btnAgregarPuntos.Visible)
     End Sub
 
     <Fact>

@@ -9,6 +9,31 @@ Public Class KeypadTests
         CType(frm.Controls.Find(boton, True)(0), Button).PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Pulsar where the press may open a modal dialog (a message box): each one is closed after a
+    ''' second instead of waiting for a user. Returns how many there were.
+    ''' </summary>
+    Friend Shared Function PulsarSinEsperar(frm As Form, boton As String) As Integer
+        Dim abiertas = Application.OpenForms.Cast(Of Form).ToList
+        Dim dialogos = 0
+        Using reloj As New Timer With {.Interval = 1000}
+            AddHandler reloj.Tick, Sub()
+                                       For Each f In Application.OpenForms.Cast(Of Form).Except(abiertas).ToList
+                                           f.Close()
+                                           dialogos += 1
+                                       Next
+                                   End Sub
+            reloj.Start()
+            Pulsar(frm, boton)
+        End Using
+        Return dialogos
+    End Function
+
+    ''' <summary>A key released in a control, as the keyboard or a card reader sends it.</summary>
+    Friend Shared Sub Tecla(ctl As Control, tecla As Keys)
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(tecla)})
+    End Sub
+
     <Fact>
     Public Sub Digits_Clear_Delete_And_Ok_Return_The_Plain_Number()
         Dim frm = Teclado("", 10)
@@ -28,8 +53,10 @@ Public Class KeypadTests
         Pulsar(frm, "cmd9")
         Pulsar(frm, "cmd000")
         Pulsar(frm, "cmd7")
+        Pulsar(frm, "cmd8")
+        Pulsar(frm, "cmd5")
         Pulsar(frm, "cmdOk")
-        Assert.Equal("9000", frm.Valor)
+        Assert.Equal("978", frm.Valor)
     End Sub
 
     <Fact>

@@ -236,6 +236,34 @@ Public Class TableDayTests
     End Sub
 
     <Fact>
+    Public Sub frmCambioPagador_And_frmCierre_Save_Untouched_Counts_Of_A_Thousand_Or_More()
+        Dim nro = MesaAbierta()
+        Reponer(nro, New Dictionary(Of Integer, Integer) From {{1, 1200}})
+        dao.Confirmar_Reposicion(dao.GetGrillaReposicion(Ruleta, nro)(0).id_Reposicion)
+        Entrar(nro)
+
+        ' The incoming payer as the keypad and the name lookup leave him.
+        Dim cambio As New frmCambioPagador
+        cambio.Show()
+        cambio.Controls.Find("txtLegPagador", True)(0).Text = "1002"
+        cambio.Controls.Find("lblPagNombre", True)(0).Text = "MARIA GONZALEZ"
+        cambio.Controls.Find("btnAceptar", True)(0).Enabled = True
+        Assert.Equal(0, KeypadTests.PulsarSinEsperar(cambio, "btnAceptar"))
+        Assert.True(cambio.bProcesado)
+        Assert.Equal(1002D, dao.GetPlanilla(Ruleta, nro).LegPagador1.Value)
+        Assert.Equal(1200D, Cuenta(nro)(1))
+
+        ' frmCierre opens with the bank's total and can be accepted as it stands.
+        Dim cierre As New frmCierre
+        cierre.Show()
+        Assert.Equal(Format(600000, "##,##0"), cierre.Controls.Find("lblTotal", True)(0).Text)
+        Assert.Equal(0, KeypadTests.PulsarSinEsperar(cierre, "btnAceptar"))
+        Assert.True(cierre.bProcesado)
+        Assert.Equal(600000D, dao.GetPlanilla(pPlanilla.Id).Cierre.Value)
+        Assert.Null(dao.GetPlanilla(Ruleta, nro))
+    End Sub
+
+    <Fact>
     Public Sub Closing_Frees_The_Table_And_The_Next_Opening_Starts_From_The_Closing_Count()
         Dim nro = MesaAbierta()
         Dim abierta = dao.GetPlanilla(Ruleta, nro)
