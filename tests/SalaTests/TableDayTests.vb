@@ -242,9 +242,10 @@ Public Class TableDayTests
         dao.Confirmar_Reposicion(dao.GetGrillaReposicion(Ruleta, nro)(0).id_Reposicion)
         Entrar(nro)
 
-        ' The incoming payer as the keypad and the name lookup leave him.
         Dim cambio As New frmCambioPagador
         cambio.Show()
+        Assert.Equal(Format(600000, "##,##0"), cambio.Controls.Find("lblTotal", True)(0).Text)
+        ' The incoming payer as the keypad and the name lookup leave him.
         cambio.Controls.Find("txtLegPagador", True)(0).Text = "1002"
         cambio.Controls.Find("lblPagNombre", True)(0).Text = "MARIA GONZALEZ"
         cambio.Controls.Find("btnAceptar", True)(0).Enabled = True
