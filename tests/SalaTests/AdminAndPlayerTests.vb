@@ -250,10 +250,7 @@ Public Class AdminAndPlayerTests
     <Fact>
     Public Sub ACEPTAR_On_frmAgregarProducto_Adds_The_Line_To_The_Open_Sheet()
         Dim arion As New DAO_ARION
-        Dim mesa = NuevaMesa(abrir:=True)
-        pJuego = New DAO_JUEGO().GetJuego(1)
-        pMesa = mesa
-        pPlanilla = dao.GetPlanilla(1, mesa.Nro.Value)
+        EnLaMesa(NuevaMesa(abrir:=True))
         For Each producto In {5, 1}
             ' As frmInvitacionLista opens it for a product.
             Dim frm As New frmAgregarProducto With {.Text_Producto = arion.GetProducto(producto).descripcion, .Codigo_Producto = producto, .Cantidad = 2, .Valor = ""}
