@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Starts the local PostgreSQL server and creates the databases from the shipped SQL when missing:
-#   parcialsala <- 001_CapaDatos/sql/*.sql (the sala database)
+#   parcialsala <- CapaDatos/sql/*.sql (the sala database)
 #   apifloor    <- stubs/apifloor/*.sql   (stand-in of the player-card system)
 # With --fresh both databases are dropped and made again.
 set -euo pipefail
@@ -24,5 +24,5 @@ make_db() { # name, folder
   fi
 }
 [ "${1:-}" = --fresh ] && FRESH=1
-make_db parcialsala 001_CapaDatos/sql
+make_db parcialsala CapaDatos/sql
 make_db apifloor stubs/apifloor
