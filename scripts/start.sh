@@ -4,7 +4,7 @@
 set -euo pipefail
 root=$(cd "$(dirname "$0")/.." && pwd)
 bash "$root/scripts/db.sh"
-[ -f "$root/002_slnAppSala/src/bin/Debug/net48/slnAppSala.exe" ] || dotnet build "$root/slnAppSala.slnx" -nologo -v q
-cd "$root/002_slnAppSala/src/bin/Debug/net48"
+[ -f "$root/slnAppSala/bin/Debug/net48/slnAppSala.exe" ] || dotnet build "$root/slnAppSala.slnx" -nologo -v q
+cd "$root/slnAppSala/bin/Debug/net48"
 export LANG=es_PY.UTF-8 MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then exec mono slnAppSala.exe; else exec xvfb-run -a -s '-screen 0 1280x1024x24' mono slnAppSala.exe; fi
