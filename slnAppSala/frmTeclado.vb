@@ -62,7 +62,7 @@ Public Class frmTeclado
         Monto = IIf(sPantalla = "", 0, sPantalla)
 
         ' Shows 1234567 as "1,234,567", using the current culture's separator.
-        lblPantalla.Text = Format(Double.Parse(Monto), "##,##0")
+        lblPantalla.Text = Format(Monto, "##,##0")
     End Sub
 
     Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
@@ -114,8 +114,7 @@ Public Class frmTeclado
         End Select
     End Sub
     Private Sub frmTeclado_KeyUp(sender As Object, e As KeyEventArgs) Handles MyBase.KeyUp
-        ' Key code 13 is Enter.
-        If (e.KeyCode <> 13) Then Exit Sub
+        If (e.KeyCode <> Keys.Enter) Then Exit Sub
         cmdOk.PerformClick()
     End Sub
 
