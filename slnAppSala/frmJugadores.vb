@@ -1,5 +1,3 @@
-Imports System.Linq
-Imports System.Drawing.Printing
 Imports CapaDatos
 
 
@@ -158,10 +156,9 @@ Public Class frmJugadores
     ''' seat; SingleOrDefault throws when more than one does.
     ''' </summary>
     Public Function ObtenerJugador(indice As String) As Jugador
-        Dim query As Jugador = (From A In lstJugadores
+        Return (From A In lstJugadores
                                       Where A.INDICE = indice
                                       Select A).SingleOrDefault()
-        Return query
 
     End Function
     ''' <summary>
@@ -229,8 +226,6 @@ Public Class frmJugadores
         ' this.
         indiceJug = Strings.Right(boton.Name.ToString, 1)
 
-        Dim jugAdd As New Jugador
-
         frmIngCarta.jugaAdd.idMesaJuego = pMesa.ID
         frmIngCarta.jugaAdd.INDICE = indiceJug
         ' The card form gets this same list instance, not a copy.
@@ -287,7 +282,6 @@ Public Class frmJugadores
         Dim frmKeybod As New frmTeclado
 
 
-        Dim OctaCashless As New pkg_octa_cashless
         Dim ObjMesa As New DAO_MESAJUEGO
         Dim jugCarga As Jugador
 
@@ -317,12 +311,11 @@ Public Class frmJugadores
 
 
                 Dim objOctaLoyalty As New pkg_octa_loyalty
-                Dim objOctaCard As New DAO_V_Octa_cards
                 Dim idTransPuntos As Long = 0
                 Dim octaTran As New Octavia_Transaccion
 
                 Try
-                    octaTran.id_Juego = CInt(pJuego.Codigo)
+                    octaTran.id_Juego = pJuego.Codigo
                     octaTran.mesa = pMesa.Nro
                     octaTran.id_Planilla = Convert.ToInt32(pPlanilla.Id)
                     octaTran.terminal_id = pMesa.ID
