@@ -28,7 +28,7 @@ Public Class frmCargaPunto
     Private Sub Obtener_Datos_Tarjeta(sTarjeta As String)
         Dim sTarjeta1 As String = Trim(sTarjeta)
         If sTarjeta1 = "" Then Return
-        Dim x As New CapaDatos.pkg_octa_loyalty
+        Dim objOctaLoyalty As New CapaDatos.pkg_octa_loyalty
         Dim oInterfaz As New CapaDatos.DAO_V_Octa_cards
         ' Hidden up front so a failed or rejected lookup leaves no way to award points.
         btnAgregarPuntos.Visible = False
@@ -41,7 +41,7 @@ Public Class frmCargaPunto
                 lblNombre.Text = oJugador.first_name & " " & oJugador.middle_name & ", " & oJugador.last_name
                 lblCedula.Text = oJugador.idencard_number
                 If lblNombre.Text <> "" Then
-                    puntos = x.get_card_balance(sTarjeta1)
+                    puntos = objOctaLoyalty.get_card_balance(sTarjeta1)
                     lblPuntos.Text = Format(puntos, "##,##0")
                     sTarjetaBanda = sTarjeta1
                 End If
@@ -80,8 +80,7 @@ Public Class frmCargaPunto
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnAgregarPuntos.Click
         Dim oTeclado As New frmTeclado
-        Dim x As New CapaDatos.pkg_octa_cashless
-        Dim z As New CapaDatos.DAO_MESAJUEGO
+        Dim ObjMesa As New CapaDatos.DAO_MESAJUEGO
         oTeclado.MaxText = 20
         oTeclado.Valor = 0
         oTeclado.lblPantalla.Text = 0
@@ -96,11 +95,10 @@ Public Class frmCargaPunto
             oFrmMsg.ShowDialog()
             oFrmMsg.Dispose()
             If oFrmMsg.bConfirmar Then
-                Dim pp As New CapaDatos.pkg_octa_loyalty
-                Dim oInterfaz As New CapaDatos.DAO_V_Octa_cards
+                Dim objOctaLoyalty As New CapaDatos.pkg_octa_loyalty
                 btnAgregarPuntos.Visible = False
                 btnLimpiar.Visible = False
-                Dim puntos As Long = 0
+                Dim idTransPuntos As Long = 0
                 Dim oJonavia As New CapaDatos.Octavia_Transaccion
 
                 Try
@@ -118,17 +116,17 @@ Public Class frmCargaPunto
                     oJonavia.comment = "SALA : " & pJuego.Descripcion & " MESA NRO. " & pMesa.Nro.ToString & "; Puntos " & oTeclado.Valor
                     ' The record is saved before the loyalty account is touched, so a failed
                     ' adjustment still leaves a row that the catch below marks with the error.
-                    z.AddRegistoOctavia(oJonavia)
+                    ObjMesa.AddRegistoOctavia(oJonavia)
 
                     ' The value returned here is stored as the record's transaction_id, not as a
                     ' balance; the balance is read again below.
-                    puntos = pp.adjust_loyalty_account(pMesa.ID, Terminal_type,
+                    idTransPuntos = objOctaLoyalty.adjust_loyalty_account(pMesa.ID, Terminal_type,
                            sTarjetaBanda, oJonavia.amount.Value, oJonavia.comment)
 
-                    oJonavia.transaction_id = puntos
-                    z.ActualizarRegistoOctavia(oJonavia)
-                    Dim xx As New CapaDatos.pkg_octa_loyalty
-                    Dim pt As Integer = xx.get_card_balance(sTarjetaBanda)
+                    oJonavia.transaction_id = idTransPuntos
+                    ObjMesa.ActualizarRegistoOctavia(oJonavia)
+                    Dim objOctaSaldo As New CapaDatos.pkg_octa_loyalty
+                    Dim pt As Integer = objOctaSaldo.get_card_balance(sTarjetaBanda)
                     lblPuntos.Text = Format(pt, "##,##0")
                     ' Cleared after an award so another award needs a new swipe and lookup.
                     sTarjetaBanda = ""
@@ -146,7 +144,7 @@ Public Class frmCargaPunto
 
                 Catch ex As Exception
                     oJonavia.logError = ex.Message
-                    If oJonavia.id_Registro > 0 Then z.ActualizarRegistoOctavia(oJonavia)
+                    If oJonavia.id_Registro > 0 Then ObjMesa.ActualizarRegistoOctavia(oJonavia)
                     CapaDatos.CLogging.Log(ex.Message & " ; ")
                     MessageBox.Show(ex.Message.ToString, sVersion)
                 End Try
