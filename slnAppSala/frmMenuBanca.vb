@@ -63,7 +63,6 @@ Public Class frmMenuBanca
     Private Sub btnMenu_Click(sender As Object, e As EventArgs) Handles btnRetirarFicha.Click, btnReposicion.Click, btnSalir.Click, btnConfirmarReposicion.Click, btnConfirmarRetiro.Click
 
         Dim btn = CType(sender, Button)
-        Dim frm As Windows.Forms.Form = Nothing
 
         Try
 

@@ -70,7 +70,6 @@ Public Class frmReposicionManual
     Private Sub cmdAcpetar_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
         Try
             Dim daoMESA As New DAO_MESAJUEGO
-            Dim sTipo As String = "T"
             Dim anticipoNew As New tmpDetalle_Mov_Banca
             Dim listaNew As New List(Of tmpDetalle_Mov_Banca)
 
@@ -83,7 +82,7 @@ Public Class frmReposicionManual
                 anticipoNew = New tmpDetalle_Mov_Banca
             Next
 
-            Dim aa As Boolean = daoMESA.Reposicion_Manual(pJuego.Codigo, pMesa.Nro.Value, listaNew)
+            daoMESA.Reposicion_Manual(pJuego.Codigo, pMesa.Nro.Value, listaNew)
             ' Set only after Reposicion_Manual returns without throwing; the caller reads it after
             ' Close.
             Me.bProcesado = True

@@ -1,8 +1,4 @@
 Imports CapaDatos
-Imports System
-Imports System.Collections.Generic
-Imports System.Linq
-Imports System.Windows.Forms
 
 Public Class frmRetiroFichaManual
     Dim dMontoTotal As Double
@@ -69,10 +65,8 @@ Public Class frmRetiroFichaManual
         Try
 
             Dim objDao As DAO_MESAJUEGO = New DAO_MESAJUEGO
-            Dim Estado As String = "T"
             Dim listHistorico As tmpDetalle_Mov_Banca = New tmpDetalle_Mov_Banca
             Dim DatosEntradaImpo As List(Of tmpDetalle_Mov_Banca) = New List(Of tmpDetalle_Mov_Banca)
-            Dim bres As Boolean
 
             ' Rows left at zero are sent as well.
             For Each rows As DataGridViewRow In grdFicha.Rows
@@ -85,7 +79,7 @@ Public Class frmRetiroFichaManual
                 listHistorico = New tmpDetalle_Mov_Banca
             Next
 
-            bres = objDao.RetiroFicha_Manual(pJuego.Codigo, pMesa.Nro.Value, DatosEntradaImpo)
+            objDao.RetiroFicha_Manual(pJuego.Codigo, pMesa.Nro.Value, DatosEntradaImpo)
             bProcesado = True
             Me.Close()
         Catch ex As Exception
