@@ -30,9 +30,9 @@ Public Class frmCambioPagador
         Dim oFrm As frmTeclado
         Dim dFichaVal As Double
         Dim dMontoParcial As Double
-        Dim dMontoMonto As Double
+        Dim dMontoAnterior As Double
         dMontoParcial = 0
-        dMontoMonto = 0
+        dMontoAnterior = 0
 
         ' Header clicks report index -1 and are ignored.
         If e.RowIndex > -1 And e.ColumnIndex > -1 Then
@@ -43,7 +43,7 @@ Public Class frmCambioPagador
             oFrm.Valor = grdFicha.Rows(e.RowIndex).Cells(2).Value.ToString
             ' Column 3 holds text formatted with "##,##0", so the dots are stripped before parsing
             ' back to a number, e.g. "5.000" becomes 5000.
-            dMontoMonto = Format(Double.Parse(grdFicha.Rows(e.RowIndex).Cells(3).Value.ToString.Replace(".", "")), "")
+            dMontoAnterior = Format(Double.Parse(grdFicha.Rows(e.RowIndex).Cells(3).Value.ToString.Replace(".", "")), "")
             ' Four digits caps a chip count at 9999.
             oFrm.MaxText = 4
             oFrm.ShowDialog()
@@ -59,7 +59,7 @@ Public Class frmCambioPagador
             grdFicha.Rows(e.RowIndex).Cells(3).Value = Format(dMontoParcial, "##,##0")
             ' Swap this row's old subtotal for the new one so the running total needs no full
             ' recount. For example, 5 chips of 1,000 (5,000) changed to 8 adds 3,000.
-            dMontoTotal = dMontoTotal - dMontoMonto + dMontoParcial
+            dMontoTotal = dMontoTotal - dMontoAnterior + dMontoParcial
             lblTotal.Text = Format(dMontoTotal, "##,##0")
         End If
     End Sub

@@ -53,9 +53,9 @@ Public Class frmLeerTarjetaMagnetica
                     ' Only the exact, case-sensitive status "Active" seats the player; jugaAdd was
                     ' already filled, so rejection must clear it.
                     If jugadorLY.card_Status = "Active" Then
-                        Dim paquete2 As DAO_MESAJUEGO
-                        paquete2 = New DAO_MESAJUEGO()
-                        paquete2.AddJugador(jugaAdd)
+                        Dim daoMesa As DAO_MESAJUEGO
+                        daoMesa = New DAO_MESAJUEGO()
+                        daoMesa.AddJugador(jugaAdd)
                         Me.Close()
                     Else
                         LIMPIAR()

@@ -65,18 +65,18 @@ Public Class frmRetiroFichaManual
         Try
 
             Dim objDao As DAO_MESAJUEGO = New DAO_MESAJUEGO
-            Dim listHistorico As tmpDetalle_Mov_Banca = New tmpDetalle_Mov_Banca
+            Dim itmDetalle As tmpDetalle_Mov_Banca = New tmpDetalle_Mov_Banca
             Dim DatosEntradaImpo As List(Of tmpDetalle_Mov_Banca) = New List(Of tmpDetalle_Mov_Banca)
 
             ' Rows left at zero are sent as well.
             For Each rows As DataGridViewRow In grdFicha.Rows
 
-                listHistorico.ID = pPlanilla.Id
-                listHistorico.Ficha = Integer.Parse(CStr(rows.Cells(0).Value))
-                listHistorico.cantidad = Integer.Parse(CStr(rows.Cells(2).Value))
-                DatosEntradaImpo.Add(listHistorico)
+                itmDetalle.ID = pPlanilla.Id
+                itmDetalle.Ficha = Integer.Parse(CStr(rows.Cells(0).Value))
+                itmDetalle.cantidad = Integer.Parse(CStr(rows.Cells(2).Value))
+                DatosEntradaImpo.Add(itmDetalle)
                 ' A fresh object per row keeps list entries from sharing one instance.
-                listHistorico = New tmpDetalle_Mov_Banca
+                itmDetalle = New tmpDetalle_Mov_Banca
             Next
 
             objDao.RetiroFicha_Manual(pJuego.Codigo, pMesa.Nro.Value, DatosEntradaImpo)
