@@ -62,11 +62,9 @@ Public Class frmCambioSupervisor
     Private Sub btnAceptar_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
         Try
             Dim cMesaJuego As New DAO_MESAJUEGO
-            Dim cPlanilla As Planilla
             ' If this call throws, Procesado stays unset, pPlanilla keeps its old sheet and the
             ' dialog stays open.
-            cPlanilla = cMesaJuego.CambioSupervisor(ModuloPrincipal.pJuego.Codigo, ModuloPrincipal.pMesa.Nro.Value, txtLegSupervisor.Text, lblSupNombre.Text)
-            ModuloPrincipal.pPlanilla = cPlanilla
+            ModuloPrincipal.pPlanilla = cMesaJuego.CambioSupervisor(ModuloPrincipal.pJuego.Codigo, ModuloPrincipal.pMesa.Nro.Value, txtLegSupervisor.Text, lblSupNombre.Text)
 
             ' Callers read Procesado as "SI" after a recorded change or "NO" after Cancel.
             Me.Procesado = "SI"

@@ -79,8 +79,7 @@ Public Class frmLogin
                 Dim objPlanilla As Planilla
                 objPlanilla = dao_mesajuego.GetPlanilla(pMesa.id_juego, pMesa.Nro)
                 pPlanilla = objPlanilla
-                Dim sUltimaVentaMesa = dao_mesajuego.Obtener_Ultimas_Ventas(objPlanilla.id_juego, objPlanilla.Mesa)
-                sUltimaVenta = sUltimaVentaMesa
+                sUltimaVenta = dao_mesajuego.Obtener_Ultimas_Ventas(objPlanilla.id_juego, objPlanilla.Mesa)
             End If
 
             Dim frmnew = New frmMenu
