@@ -73,8 +73,8 @@ Public Class frmCanje
 
     Private Sub btnGuardar_Click(sender As Object, e As EventArgs) Handles btnGuardar.Click
         Dim sMensaje As String
-        Dim nSaldo As Decimal
-        Dim nIdVenta As Decimal
+        Dim nIdMovEfectivo As Decimal
+        Dim nIdMovBanca As Decimal
 
         Dim oFrmMensaje As New frmMensajes()
 
@@ -90,8 +90,8 @@ Public Class frmCanje
                 oMesaJuego.Registrar_Venta(pJuego.Codigo, pMesa.Nro,
                                            sMonto,
                                            IIf(optEfectivo.Checked, "VE", "VT"),
-                                           nIdVenta,
-                                           nSaldo, Jug)
+                                           nIdMovBanca,
+                                           nIdMovEfectivo, Jug)
                 sMonto = 0
                 txtPantalla.Text = sMonto
                 sUltimaVenta = oMesaJuego.Obtener_Ultimas_Ventas(pJuego.Codigo, pMesa.Nro)

@@ -411,11 +411,11 @@ Public Class AdminAndPlayerTests
         Sentar(mesa.ID, "1")
         Sentar(mesa.ID, "6")
         Dim jug = dao.lstJugadores(mesa.ID).Single(Function(j) j.INDICE = 1)
-        Dim nIdVenta As Decimal
-        Dim nSaldo As Decimal
-        dao.Registrar_Venta(1, mesa.Nro.Value, 20000.0, "VE", nIdVenta, nSaldo, jug)
-        Assert.True(nSaldo > 0)
-        dao.Registrar_Venta(1, mesa.Nro.Value, 5000.0, "VT", nIdVenta, nSaldo, Nothing)
+        Dim nIdMovBanca As Decimal
+        Dim nIdMovEfectivo As Decimal
+        dao.Registrar_Venta(1, mesa.Nro.Value, 20000.0, "VE", nIdMovBanca, nIdMovEfectivo, jug)
+        Assert.True(nIdMovEfectivo > 0)
+        dao.Registrar_Venta(1, mesa.Nro.Value, 5000.0, "VT", nIdMovBanca, nIdMovEfectivo, Nothing)
 
         Dim jugadores = dao.lstJugadores(mesa.ID)
         Assert.Equal(20000.0, jugadores.Single(Function(j) j.INDICE = 1).VENTA)

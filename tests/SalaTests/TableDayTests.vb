@@ -351,9 +351,9 @@ Public Class TableDayTests
         Dim nro = MesaAbierta()
         Dim ids As New List(Of Decimal)
         For Each monto In {2000D, 1500000D, 20000D, 5000D}
-            Dim nIdVenta As Decimal, nSaldo As Decimal
-            dao.Registrar_Venta(Ruleta, nro, monto, "VE", nIdVenta, nSaldo, Nothing)
-            ids.Add(nSaldo)
+            Dim nIdMovBanca As Decimal, nIdMovEfectivo As Decimal
+            dao.Registrar_Venta(Ruleta, nro, monto, "VE", nIdMovBanca, nIdMovEfectivo, Nothing)
+            ids.Add(nIdMovEfectivo)
         Next
 
         Assert.True(ids(0) > 0)
