@@ -1,4 +1,3 @@
-Imports System.ComponentModel
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class frmCambioSupervisor
     Inherits System.Windows.Forms.Form

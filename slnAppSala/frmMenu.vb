@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 Imports CapaDatos.CLogging
 
 Public Class frmMenu
