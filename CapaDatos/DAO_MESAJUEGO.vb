@@ -1,10 +1,5 @@
 Imports System.Transactions
 Imports System.Data
-Imports System.Linq.Expressions
-Imports System.Runtime.CompilerServices
-Imports Oracle.ManagedDataAccess.Client
-Imports System.Data.Linq.SqlClient
-Imports System.Data.Linq
 
 ''' <summary>
 ''' Data access for gaming tables (MesaJuego) behind the iDAO interface. Every method opens its own

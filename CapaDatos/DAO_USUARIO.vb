@@ -1,5 +1,3 @@
-Imports System.Data.Linq
-Imports System.Linq.Expressions
 Imports System.Security.Authentication
 
 Public Class DAO_USUARIO

@@ -1,5 +1,4 @@
 Imports Oracle.ManagedDataAccess.Client
-Imports Oracle.ManagedDataAccess.Types
 Public Class Player
     Public Property p_player_id As Integer
     Public Property p_first_name As String
