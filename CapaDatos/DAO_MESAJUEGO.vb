@@ -136,7 +136,6 @@ Public Class DAO_MESAJUEGO
             Using scope As New TransactionScope()
                 Try
                     Dim detalle_id As Integer = 0
-                    Dim sEstadoPlanilla As String = String.Empty
                     dtx.Reposicion_Banca_2022(p_cabecera.Juego, p_cabecera.Mesa)
 
 
@@ -252,7 +251,6 @@ Public Class DAO_MESAJUEGO
         Using dtx As SalaDataContext = CBaseDato.getConexionDirecta
             Using scope As New TransactionScope()
                 Try
-                    Dim detalle_id As Integer = 0
                     Dim id_planilla As Integer = 0
 
 
@@ -694,7 +692,7 @@ Public Class DAO_MESAJUEGO
                     dtx.tmpDetalle_Mov_Banca.InsertAllOnSubmit(p_detalle_ficha)
                     dtx.SubmitChanges()
 
-                    Dim id_planilla = dtx.Reposicion_Banca_2022(p_id_juego, p_nro_mesa)
+                    dtx.Reposicion_Banca_2022(p_id_juego, p_nro_mesa)
 
                     dtx.tmpDetalle_Mov_Banca.DeleteAllOnSubmit(p_detalle_ficha)
                     dtx.SubmitChanges()
@@ -740,7 +738,7 @@ Public Class DAO_MESAJUEGO
                     dtx.tmpDetalle_Mov_Banca.InsertAllOnSubmit(p_detalle_ficha)
                     dtx.SubmitChanges()
 
-                    Dim id_planilla = dtx.RetiroFicha_Banca_2022(p_id_juego, p_nro_mesa)
+                    dtx.RetiroFicha_Banca_2022(p_id_juego, p_nro_mesa)
 
                     dtx.tmpDetalle_Mov_Banca.DeleteAllOnSubmit(p_detalle_ficha)
                     dtx.SubmitChanges()
@@ -777,7 +775,7 @@ Public Class DAO_MESAJUEGO
         Using dtx As SalaDataContext = CBaseDato.getConexionDirecta
             ' The text of the last sales comes back through resultado. The procedure's own return
             ' value is not used.
-            Dim id_mesa As Integer = dtx.CONSULTAR_ULTIMAS_VENTAS_2022(pJuego, p_nro_mesa, resultado)
+            dtx.CONSULTAR_ULTIMAS_VENTAS_2022(pJuego, p_nro_mesa, resultado)
         End Using
         Return resultado
     End Function
@@ -791,7 +789,6 @@ Public Class DAO_MESAJUEGO
     End Function
 
     Public Sub Obtener_Vista_Previa_Sambullo(pJuego As Integer, p_nro_mesa As Integer, ByRef p_monto As Double, ByRef p_fecha_ini As Date, ByRef p_fecha_fin As Date)
-        Dim resultado As String = ""
         Using dtx As SalaDataContext = CBaseDato.getConexionDirecta
             Dim montos = (From r In dtx.VISTA_PREVIA_RETIRO_SAMBULLO(pJuego, p_nro_mesa) Select r).SingleOrDefault
             ' IIf evaluates both branches. A null total becomes 0.
@@ -811,7 +808,6 @@ Public Class DAO_MESAJUEGO
     ''' logging here.
     ''' </summary>
     Public Sub Procesar_Retiro_Sambullo(pJuego As Integer, p_nro_mesa As Integer)
-        Dim resultado As String = ""
         Using dtx As SalaDataContext = CBaseDato.getConexionDirecta
             dtx.PROCESAR_RETIRO_SAMBULLO(pJuego, p_nro_mesa)
 
@@ -821,7 +817,6 @@ Public Class DAO_MESAJUEGO
 
     Public Sub AddJugador(ByRef p_jugador As Jugador)
 
-        Dim objJugador As New JugadorMesaJuego
         Dim item As Int16
         Using dtx As SalaDataContext = CBaseDato.getConexionDirecta
             Try

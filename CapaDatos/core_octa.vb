@@ -1,5 +1,3 @@
-Imports Oracle.ManagedDataAccess.Client
-
 ''' <summary>
 ''' Marked Serializable so instances can be stored or passed where serialization is required. punto
 ''' is never filled by this DAO and stays 0.
@@ -23,7 +21,6 @@ Public Class DAO_V_Octa_cards
     ''' </summary>
     Dim sInsql As String
     Dim cnn As New OraclePackageHelper
-    Dim da As New OracleDataAdapter
     Dim dt As New DataTable
 
     ''' <summary>

@@ -30,8 +30,6 @@ Public Class pkg_octa_reception
     ''' block closes it even when the call throws.
     ''' </summary>
     Dim cnn As New OraclePackageHelper
-    Dim da As New OracleDataAdapter
-    Dim dt As New DataTable
 
 
     '-----------------------------------------------------------------------
