@@ -81,7 +81,6 @@ Public Class DAO_MESAJUEGO
                     ' detalle_id goes into the header procedure, and the detail lines below are
                     ' written against the value it holds after this call.
                     dtx.Cargar_Planilla_Detalle(p_cabecera.Juego, p_cabecera.Mesa, detalle_id, p_cabecera.Turno, Char.Parse(p_cabecera.Partida))
-                    detalle_id = Convert.ToInt32(detalle_id)
                     For Each itemDetalle In p_detalle
                         dtx.usp_DetallePlanilla_CargarPlanilla(detalle_id, itemDetalle.Ficha, itemDetalle.cantidad, p_operacion)
                     Next
@@ -95,7 +94,6 @@ Public Class DAO_MESAJUEGO
                     If p_operacion <> "CERRAR" Then
 
                         dtx.Generar_PlanillaInsert_New(detalle_id, p_cabecera.Juego, p_cabecera.Mesa, p_turno, id_maestro)
-                        detalle_id = Convert.ToInt32(detalle_id)
                     End If
 
                     dtx.SubmitChanges()
@@ -306,7 +304,7 @@ Public Class DAO_MESAJUEGO
             Using scope As New TransactionScope
                 Try
 
-                    resultado = (dtx.Apertura_Banca_2022(p_id_juego, p_nro, p_legPag, p_legSup, p_turno)).ToString
+                    resultado = dtx.Apertura_Banca_2022(p_id_juego, p_nro, p_legPag, p_legSup, p_turno)
 
                     dtx.SubmitChanges()
                     dtx.Dispose()
