@@ -120,7 +120,7 @@ Public Class DAO_ARION
     End Sub
 
     Public Function Insertar_Comanda(p_id_planilla As Integer) As Boolean
-        Dim flag = False
+        Dim bEnviada = False
         Using bcd As SalaDataContext = CBaseDato.getConexionDirecta
             Try
                 For Each oTemp In (From A In bcd.Temp_Item_Comanda
@@ -134,13 +134,13 @@ Public Class DAO_ARION
                 bcd.Dispose()
                 ' Reached only after SubmitChanges succeeds. A failure is rethrown, so callers see
                 ' True or an exception, never False.
-                flag = True
+                bEnviada = True
             Catch ex As Exception
                 CLogging.Log(ex.Message & " ; ")
                 Throw ex
             End Try
         End Using
-        Return flag
+        Return bEnviada
     End Function
 
 

@@ -146,12 +146,12 @@ Public Class DAO_JUEGO
     End Function
 
     Public Function GetId_Banca(id_juego As Integer, nro_mesa As Integer) As Integer
-        Dim x As Integer
+        Dim id_banca As Integer
         Using bcd As SalaDataContext = CBaseDato.getConexionDirecta
             Try
                 ' If the function result has no value, reading .Value throws, and the error is
                 ' logged and rethrown instead of returning 0.
-                x = bcd.Obtener_Juego_Mesa_id_banca(id_juego, nro_mesa).Value
+                id_banca = bcd.Obtener_Juego_Mesa_id_banca(id_juego, nro_mesa).Value
                 bcd.SubmitChanges()
                 bcd.Dispose()
             Catch ex As Exception
@@ -159,7 +159,7 @@ Public Class DAO_JUEGO
                 Throw ex
             End Try
         End Using
-        Return x
+        Return id_banca
     End Function
 
     Public Sub Validar(p_obj As Object) Implements iDAO.Validar

@@ -628,8 +628,8 @@ Public Class DAO_MESAJUEGO
             Try
                 ' The open sheet id of the table is resolved first and passed as a nullable
                 ' decimal to the status procedure.
-                Dim par As Nullable(Of Decimal) = dtx.Obtener_Nro_id_planilla_2022(p_id_juego, p_nro_mesa)
-                lst = dtx.ESTADO_ACUAL_BANCA_2022(par).ToList
+                Dim id_planilla As Nullable(Of Decimal) = dtx.Obtener_Nro_id_planilla_2022(p_id_juego, p_nro_mesa)
+                lst = dtx.ESTADO_ACUAL_BANCA_2022(id_planilla).ToList
                 dtx.SubmitChanges()
                 dtx.Dispose()
             Catch ex As Exception

@@ -96,10 +96,10 @@ Public Class DAO_USUARIO
         RESP = 0
         Using contexto As SalaDataContext = CBaseDato.getConexionDirecta()
 
-            Dim estado As Usuario_New = (From A In contexto.Usuario_New Where A.log_usuario = p_log_usuario AndAlso A.contrasenha = p_contrasebha Select A).SingleOrDefault
+            Dim usuario As Usuario_New = (From A In contexto.Usuario_New Where A.log_usuario = p_log_usuario AndAlso A.contrasenha = p_contrasebha Select A).SingleOrDefault
 
             Try
-                RESP = estado.id_usuario
+                RESP = usuario.id_usuario
             Catch ex As Exception
                 Dim MSG_ As String = "Usuario o password incorrecto"
                 Throw New AuthenticationException(MSG_)
