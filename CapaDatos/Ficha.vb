@@ -116,14 +116,14 @@ Public Class Ficha
     
     Protected Overridable Sub SendPropertyChanging()
         If ((Not (Me.PropertyChangingEvent) Is Nothing) _
-                    AndAlso (Me.PropertyChangingEvent IsNot Nothing)) Then
+                    = true) Then
             RaiseEvent PropertyChanging(Me, emptyChangingEventArgs)
         End If
     End Sub
     
     Protected Overridable Sub SendPropertyChanged(ByVal propertyName As [String])
         If ((Not (Me.PropertyChangedEvent) Is Nothing) _
-                    AndAlso (Me.PropertyChangedEvent IsNot Nothing)) Then
+                    = true) Then
             RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(propertyName))
         End If
     End Sub
