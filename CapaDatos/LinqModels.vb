@@ -4,7 +4,7 @@ Imports System.ComponentModel
 
 
 ''' <summary>
-''' Detail row of a payroll sheet for one chip. The primary key is the pair (Id, ficha), where Id is
+''' Detail row of a table's sheet for one chip. The primary key is the pair (Id, ficha), where Id is
 ''' also the key of the owning Planilla and ficha matches Ficha.Codigo.
 ''' </summary>
 <Table(Name:="dbo.DetallePlanilla")> _

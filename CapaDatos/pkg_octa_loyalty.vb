@@ -2,7 +2,7 @@ Imports Oracle.ManagedDataAccess.Client
 
 ''' <summary>
 ''' Data access for APIFLOOR.pkg_octa_loyalty. Like the cashless class, it keeps SP_Name and
-''' OraCommand in shared instance fields, so calls on one instance must not overlap.
+''' OraCommand in instance fields, so calls on one instance must not overlap.
 ''' </summary>
 Public Class pkg_octa_loyalty
     Private sInsql As String
@@ -175,7 +175,7 @@ Public Class pkg_octa_loyalty
 
     ''' <summary>
     ''' Calls the same procedure as adjust_loyalty_account2, but binds Int64 for the terminal id and
-    ''' the transaction id and allows a 200-character comment.
+    ''' allows a 200-character comment.
     ''' </summary>
     Public Function adjust_loyalty_account(
             p_terminal_id As Integer,
